@@ -12,7 +12,7 @@ if [ -z "${DISPLAY:-}" ]; then
   sleep 1
 fi
 [ -x stubs/printer-queue.sh ] && stubs/printer-queue.sh
-dotnet build LordarenElevage.sln -p:PartialBuild=true -nologo -v:q
+dotnet build LordarenElevage.sln -nologo -v:q
 runner=$(ls -d ~/.nuget/packages/nunit.consolerunner/3.16.3/tools/nunit3-console.exe)
 rc=0
 MONO_IOMAP=all mono "$runner" tests/bin/Debug/net48/Tests.dll --noheader --result=TestResult.xml || rc=$?

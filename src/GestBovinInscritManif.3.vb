@@ -576,6 +576,11 @@ Partial Public NotInheritable Class GestBovinInscritManif
 		hdrListeBovins.ValuesPrimary.Description = "Nb : {0}".ToFormatInvariant(dBindListeBovin.Count)
 	End Sub
 
+	Private Sub dBindBovin_DataSourceChanged(sender As Object, e As EventArgs) Handles dBindBovin.DataSourceChanged
+		' Mono's BindingSource drops the designer's DataMember "Alertes", so the alerts follow the animal here.
+		dBindAlertes.DataSource = If(CObj(TryCast(dBindBovin.Current, BovinPresente)?.Alertes), GetType(AlerteBovinPresente))
+	End Sub
+
 	Private Sub dBindAlertes_CurrentChanged(sender As Object, e As EventArgs) Handles dBindAlertes.CurrentChanged
 		' Pending edits on the alert grid are ended before its current row is read.
 		dBindAlertes.EndEdit()

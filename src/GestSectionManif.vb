@@ -333,6 +333,7 @@ Public NotInheritable Class GestSectionManif
             ' The list is rebuilt in Ordre sequence so that row order follows the numbering after
             ' the move.
             _ColRaces = GroupeCollection.NewInstance(_ColRaces.OrderBy(Function(ra) ra.Ordre))
+            dBindListeRaces.DataSource = _ColRaces
             dBindListeRaces.ResetBindings(False)
             ' Keeps the moved race selected: from position 2 it goes to 1.
             dBindListeRaces.Position = pos - 1
@@ -346,6 +347,7 @@ Public NotInheritable Class GestSectionManif
         If rac IsNot Nothing Then
             _ColRaces.MoveItem(rac, CollectionItemMovingDirection.Down)
             _ColRaces = GroupeCollection.NewInstance(_ColRaces.OrderBy(Function(ra) ra.Ordre))
+            dBindListeRaces.DataSource = _ColRaces
             dBindListeRaces.ResetBindings(False)
             dBindListeRaces.Position = pos + 1
         End If
@@ -412,6 +414,7 @@ Public NotInheritable Class GestSectionManif
         If sec IsNot Nothing Then
             _ColSections.MoveItem(sec, CollectionItemMovingDirection.Up)
             _ColSections = SectionCollection.NewInstance(_ColSections.OrderBy(Function(se) se.NumOrdre))
+            dBindListeSections.DataSource = _ColSections
             dBindListeSections.ResetBindings(False)
             dBindListeSections.Position = pos - 1
         End If
@@ -424,6 +427,7 @@ Public NotInheritable Class GestSectionManif
         If sec IsNot Nothing Then
             _ColSections.MoveItem(sec, CollectionItemMovingDirection.Down)
             _ColSections = SectionCollection.NewInstance(_ColSections.OrderBy(Function(se) se.NumOrdre))
+            dBindListeSections.DataSource = _ColSections
             dBindListeSections.ResetBindings(False)
             ' Keeps the moved section selected one row lower.
             dBindListeSections.Position = pos + 1

@@ -29,11 +29,13 @@ Public NotInheritable Class MajCriteres : Inherits BaseForm
         MajAffiche()
         ' Evenement must be set before the form is shown; the null check comes after MajAffiche,
         ' so the editing fields are already hidden when it throws.
-        ArgumentNullException.ThrowIfNull(_Evt, NameOf(_Evt))
+        If _Evt Is Nothing Then Throw New ArgumentNullException(NameOf(_Evt))
         _ColCriteres = _Evt.Criteres
 
         _ModeMajCritere = ModeMajObjet.AucuneMaj
         dBindManifestation.DataSource = _Evt
+        ' Mono's BindingSource drops the designer's DataMember "Criteres", so the list is bound to the rules here.
+        dBindListeCriteres.DataSource = _ColCriteres
 
         'Init cmbCategorie
         Dim dListeCorres As New GallaTor.UI.Specialized.StringComboItemCollection

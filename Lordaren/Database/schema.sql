@@ -91,5 +91,95 @@ CREATE TABLE manif.section (
 );
 
 -- == Registered animals and their alerts ==
+-- An animal registered for a show, filled from the animal data (schema arsoe) and edited by hand.
+-- sexe: 1 male, 2 female; ages in months; numero_ordre: catalogue number.
+CREATE TABLE manif.bovin_presente (
+    id_bovin serial PRIMARY KEY,
+    code_evenement int NOT NULL REFERENCES manif.evenement,
+    code_pays varchar(2) NOT NULL,
+    numero_national varchar(12) NOT NULL,
+    nom_bovin varchar(50), sexe int NOT NULL DEFAULT 2, code_race_sujet varchar(4),
+    date_naissance date, age_mois numeric, numero_travail varchar(4),
+    code_pays_mere varchar(2), numero_national_mere varchar(12), nom_mere varchar(50), code_race_mere varchar(4),
+    code_pays_pere varchar(2), numero_national_pere varchar(12), nom_pere varchar(50), code_race_pere varchar(4),
+    nom_grand_pere_maternel varchar(50),
+    numero_tiers_detenteur varchar(8), numero_cheptel_detenteur varchar(8), nom_cheptel_detenteur varchar(60),
+    adr1_cheptel_detenteur varchar(60), adr2_cheptel_detenteur varchar(60),
+    code_postal_cheptel_detenteur varchar(5), ville_cheptel_detenteur varchar(60),
+    code_categorie varchar(4) REFERENCES ref.categorie_bovin_presente,
+    date_premier_velage date, age_premier_velage numeric, date_dernier_velage date, date_derniere_ia date,
+    numero_lactation_en_cours numeric, type_performance_laitiere varchar(10),
+    perf_lait_numero_lactation numeric, perf_lait_duree_lactation numeric, perf_lait_production_305_jours numeric,
+    perf_lait_tb_305_jours numeric, perf_lait_ta_305_jours numeric,
+    perf_lait_date_controle date, perf_lait_prod_meilleur_controle numeric,
+    code_section int REFERENCES manif.section,
+    numero_ordre varchar(10),
+    user_creation varchar(50), date_creation timestamp, user_maj varchar(50), date_maj timestamp,
+    UNIQUE (code_evenement, code_pays, numero_national)
+);
+
+-- An alert on a registered animal: a participation rule of the show it fails (code_alerte "CRIT<id>").
+CREATE TABLE manif.alerte_bovin_presente (
+    id_alerte serial PRIMARY KEY,
+    code_bovin int NOT NULL REFERENCES manif.bovin_presente ON DELETE CASCADE,
+    code_alerte varchar(20) NOT NULL,
+    libelle varchar(255),
+    commentaire varchar(255),
+    est_levee boolean NOT NULL DEFAULT false,
+    date_levee timestamp, utilisateur_levee varchar(50),
+    user_creation varchar(50), date_creation timestamp, user_maj varchar(50), date_maj timestamp
+);
+
 
 -- == Animal data (schema arsoe) and its load log ==
+-- Local copies of the outside data centre's herd-book and milk-recording tables (sample rows:
+-- stubs/arsoe-sample.sql). Animals are keyed by country code + national number; sexe: 1 male, 2 female.
+CREATE TABLE arsoe.bov (
+    code_pays varchar(2) NOT NULL,
+    numero_national varchar(12) NOT NULL,
+    nom varchar(50), sexe int NOT NULL, code_race varchar(4), date_naissance date, numero_travail varchar(4),
+    code_pays_pere varchar(2), numero_national_pere varchar(12),
+    code_pays_mere varchar(2), numero_national_mere varchar(12),
+    numero_cheptel varchar(8),
+    PRIMARY KEY (code_pays, numero_national)
+);
+
+-- Holders (herds) of the main herd book (ADR) and of the Vosgienne herd book (RVG_CHEPCO).
+CREATE TABLE arsoe.adr (
+    numero_cheptel varchar(8) PRIMARY KEY,
+    destinataire1 varchar(60), adresse_voie varchar(60), distribution_speciale varchar(60),
+    code_postal varchar(5), commune varchar(60)
+);
+CREATE TABLE arsoe.rvg_chepco (LIKE arsoe.adr INCLUDING ALL);
+
+-- Calvings (fins de gestation), inseminations and other breeding events (type IA, TE, MN, ME), dry-offs.
+CREATE TABLE arsoe.fg (
+    code_pays varchar(2) NOT NULL, numero_national varchar(12) NOT NULL, date_velage date NOT NULL,
+    PRIMARY KEY (code_pays, numero_national, date_velage)
+);
+CREATE TABLE arsoe.evtrepro (
+    code_pays varchar(2) NOT NULL, numero_national varchar(12) NOT NULL, date_evenement date NOT NULL,
+    type_evenement varchar(2) NOT NULL
+);
+CREATE TABLE arsoe.tarissement (
+    code_pays varchar(2) NOT NULL, numero_national varchar(12) NOT NULL, date_tarissement date NOT NULL
+);
+
+-- Lactations (type_performance: ref MAETPL; 305-day figures in kg and g/kg) and their test-days.
+CREATE TABLE arsoe.cl_lact (
+    code_pays varchar(2) NOT NULL, numero_national varchar(12) NOT NULL, numero_lactation int NOT NULL,
+    date_velage date, type_performance varchar(10), duree_lactation int,
+    lait_305_jours numeric, tb_305_jours numeric, ta_305_jours numeric,
+    PRIMARY KEY (code_pays, numero_national, numero_lactation)
+);
+CREATE TABLE arsoe.cl_obsv (
+    code_pays varchar(2) NOT NULL, numero_national varchar(12) NOT NULL, numero_lactation int NOT NULL,
+    date_controle date NOT NULL, lait numeric, tb numeric, ta numeric
+);
+
+-- MajIC load log: one row per good load of a local table (nom_table_locale like 'arsoe.BOV').
+CREATE TABLE arsoe.majic_table (
+    id serial PRIMARY KEY,
+    nom_table_locale varchar(60) NOT NULL,
+    date_maj_ok timestamp NOT NULL
+);

@@ -1,4 +1,4 @@
-' Stand-in for Krypton.Toolkit (not served by any registry here): the style enums the designers set (kept as plain values).
+' Stand-in for Krypton.Toolkit (not served by any registry here): the style enums and style objects the designers set (kept as plain values).
 Namespace Krypton.Toolkit
     <Flags>
     Public Enum PaletteDrawBorders
@@ -16,7 +16,6 @@ Namespace Krypton.Toolkit
     End Enum
 
     Public Enum LabelStyle
-        NormalControl
         TitleControl
         BoldControl
         BoldPanel
@@ -30,18 +29,14 @@ Namespace Krypton.Toolkit
     End Enum
 
     Public Enum SeparatorStyle
-        LowProfile
         HighProfile
     End Enum
 
     Public Enum InheritBool
-        Inherit
         [True]
-        [False]
     End Enum
 
     Public Enum ButtonStyle
-        Standalone
         Alternate
     End Enum
 
@@ -59,7 +54,7 @@ Namespace Krypton.Toolkit
 
     ''' <summary>Border style of a group (plain values).</summary>
     Public Class PaletteBorder
-        Public Property DrawBorders As PaletteDrawBorders = PaletteDrawBorders.Top Or PaletteDrawBorders.Bottom Or PaletteDrawBorders.Left Or PaletteDrawBorders.Right
+        Public Property DrawBorders As PaletteDrawBorders
         Public Property Rounding As Single
     End Class
 End Namespace

@@ -1,0 +1,78 @@
+' Stand-in for GallaTor.Winforms.KryptonToolkit.Controls (not served by any registry here): DataGridView (a WinForms
+' DataGridView with Krypton style values) and its button column whose cells can hide their button.
+Imports Krypton.Toolkit
+
+Namespace GallaTor.Winforms.KryptonToolkit.Controls
+    Public Class DataGridView
+        Inherits System.Windows.Forms.DataGridView
+
+        Public ReadOnly Property StateCommon As New GridStateCommon
+        Public Property DisableContextMenu As Boolean
+        Public Property DisableTopLeftMenu As Boolean
+
+        Private _Source As BindingSource
+        Private _ItemType As Type
+
+        ''' <summary>
+        ''' Mono's grid keeps the columns' bindings of the first item type its BindingSource listed; when the source
+        ''' is pointed at a list of another type, the grid binds again, as the .NET grid does.
+        ''' </summary>
+        Protected Overrides Sub OnDataSourceChanged(e As EventArgs)
+            If _Source IsNot Nothing Then RemoveHandler _Source.ListChanged, AddressOf Source_ListChanged
+            _Source = TryCast(DataSource, BindingSource)
+            _ItemType = ItemType()
+            If _Source IsNot Nothing Then AddHandler _Source.ListChanged, AddressOf Source_ListChanged
+            MyBase.OnDataSourceChanged(e)
+        End Sub
+
+        Private Function ItemType() As Type
+            Return If(_Source Is Nothing, Nothing, ListBindingHelper.GetListItemType(_Source.List))
+        End Function
+
+        Private Sub Source_ListChanged(sender As Object, e As ListChangedEventArgs)
+            If e.ListChangedType <> ListChangedType.Reset OrElse ItemType() Is _ItemType Then Return
+            Dim source = _Source
+            DataSource = Nothing
+            DataSource = source
+        End Sub
+    End Class
+
+    Public Class GridStateCommon
+        Public Property BackStyle As PaletteBackStyle
+        Public ReadOnly Property DataCell As New GridCellState
+    End Class
+
+    Public Class GridCellState
+        Public ReadOnly Property Content As New GridCellContent
+    End Class
+
+    Public Class GridCellContent
+        Public Property MultiLine As InheritBool
+    End Class
+
+    Public Class DataGridViewEnhancedButtonColumn
+        Inherits DataGridViewButtonColumn
+
+        Public Sub New()
+            CellTemplate = New DataGridViewEnhancedButtonCell
+            UseColumnTextForButtonValue = True
+        End Sub
+
+        Public Property ButtonStyle As ButtonStyle
+    End Class
+
+    Public Class DataGridViewEnhancedButtonCell
+        Inherits DataGridViewButtonCell
+
+        ''' <summary>False: the cell shows no button.</summary>
+        Public Property ButtonVisible As Boolean = True
+
+        Protected Overrides Sub Paint(graphics As Graphics, clipBounds As Rectangle, cellBounds As Rectangle, rowIndex As Integer,
+                                      elementState As DataGridViewElementStates, value As Object, formattedValue As Object,
+                                      errorText As String, cellStyle As DataGridViewCellStyle,
+                                      advancedBorderStyle As DataGridViewAdvancedBorderStyle, paintParts As DataGridViewPaintParts)
+            If Not ButtonVisible Then paintParts = paintParts And Not (DataGridViewPaintParts.ContentBackground Or DataGridViewPaintParts.ContentForeground)
+            MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, elementState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts)
+        End Sub
+    End Class
+End Namespace

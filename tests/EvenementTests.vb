@@ -1,0 +1,178 @@
+Imports Lordaren.Elevage.Objets.ManifElevage
+Imports Lordaren.Elevage.UI
+
+''' <summary>Set-up and input helpers of the show, group and section tests.</summary>
+Public MustInherit Class ShowsTestBase
+    Inherits FormTestBase
+
+    Protected Shared Function NewShow(titre As String, jour As String) As Integer
+        Return CInt(DbScalar("INSERT INTO manif.evenement (titre, date_manifestation, annee) VALUES ('" & titre & "', '" & jour &
+                             "', " & jour.Substring(0, 4) & ") RETURNING id_evenement"))
+    End Function
+
+    Protected Shared Function NewGroup(show As Integer, race As String, titre As String, ordre As Integer) As Integer
+        Return CInt(DbScalar("INSERT INTO manif.groupe (code_evenement, code_race, titre, ordre) VALUES (" & show & ", '" & race & "', '" &
+                             titre & "', " & ordre & ") RETURNING id_groupe"))
+    End Function
+
+    Protected Shared Function NewSection(groupe As Integer, description As String, ordre As Integer) As Integer
+        Return CInt(DbScalar("INSERT INTO manif.section (code_groupe, description, num_ordre, code_categorie) VALUES (" & groupe & ", '" &
+                             description & "', " & ordre & ", 'TT') RETURNING id_section"))
+    End Function
+
+    ''' <summary>Registers an animal for the show, in a section or none.</summary>
+    Protected Shared Sub NewAnimal(show As Integer, Optional section As Integer? = Nothing)
+        DbScalar("INSERT INTO manif.bovin_presente (code_evenement, code_pays, numero_national, code_section) VALUES (" & show &
+                 ", 'FR', '" & Guid.NewGuid().ToString("N").Substring(0, 10) & "', " & If(section.HasValue, section.ToString(), "NULL") & ")")
+    End Sub
+
+    Protected Shared Sub SetYear(f As Form, year As Integer)
+        Ctl(Of GallaTor.Winforms.KryptonToolkit.Controls.AnneeSelector)(f, "ctlAnnee").Annee = New GallaTor.TimeDateHelpers.Annee(New Date(year, 1, 1))
+        Pump()
+    End Sub
+
+    ''' <summary>Types a value into a bound control and writes it to the bound object, as leaving the field does.</summary>
+    Protected Shared Sub Enter(owner As Form, name As String, value As Object)
+        Dim c = Ctl(Of Control)(owner, name)
+        Dim b = c.DataBindings(0)
+        CallByName(c, b.PropertyName, CallType.Let, value)
+        b.WriteValue()
+        Pump()
+    End Sub
+
+    Protected Shared Function Cell(owner As Form, grid As String, row As Integer, column As String) As Object
+        Return Ctl(Of DataGridView)(owner, grid).Rows(row).Cells(column).Value
+    End Function
+
+    ''' <summary>Double-clicks a row of a grid (its designer-wired handler).</summary>
+    Protected Shared Sub DoubleClickRow(owner As Form, source As String, grid As String, row As Integer)
+        Ctl(Of BindingSource)(owner, source).Position = row
+        Pump()
+        Invoke(owner, grid & "_CellDoubleClick", Ctl(Of DataGridView)(owner, grid), New DataGridViewCellEventArgs(1, row))
+    End Sub
+
+End Class
+
+''' <summary>Jobs 2-5: shows of a year and their participation rules (MajEvenement, MajCriteres).</summary>
+Public Class EvenementTests
+    Inherits ShowsTestBase
+
+    <Test>
+    Public Sub ListsTheShowsOfTheYearWithTheirCriteriaCount()
+        Dim spring = NewShow("Printemps", "2024-04-20")
+        NewShow("Automne", "2024-10-05")
+        NewShow("Ancien", "2023-05-01")
+        DbScalar("INSERT INTO manif.critere_participation (code_evenement, code_race, code_categorie) VALUES (" & spring & ", 'MO', 'VL'), (" & spring & ", 'TT', 'TT')")
+        Dim f = OpenScreen(Of MajEvenement)()
+        SetYear(f, 2024)
+        Assert.That(Ctl(Of DataGridView)(f, "dGridManifestations").Rows.Count, [Is].EqualTo(2))
+        Assert.That(Cell(f, "dGridManifestations", 0, "colNom"), [Is].EqualTo("Printemps"))
+        Assert.That(Cell(f, "dGridManifestations", 0, "NombreCriteres"), [Is].EqualTo(2))
+        Assert.That(Cell(f, "dGridManifestations", 1, "NombreCriteres"), [Is].EqualTo(0))
+    End Sub
+
+    <Test>
+    Public Sub CreatesAShowAndRefusesAnEmptyTitle()
+        Dim f = OpenScreen(Of MajEvenement)()
+        SetYear(f, 2024)
+        Click(f, "btnNewManif")
+        Enter(f, "txtDtManifestation", CType(#2024-06-15#, Date?))
+        Click(f, "btnAddManif")
+        Assert.That(Messages.Single(), Does.StartWith("Warning|"))
+        Assert.That(DbScalar("SELECT count(*) FROM manif.evenement"), [Is].EqualTo(0))
+
+        Enter(f, "txtNomManifestation", "Concours d'été")
+        Click(f, "btnAddManif")
+        Assert.That(DbScalar("SELECT titre || ' ' || date_manifestation || ' ' || annee || ' ' || user_creation FROM manif.evenement"),
+                    [Is].EqualTo("Concours d'été 2024-06-15 2024 " & Environment.UserName))
+        Assert.That(Cell(f, "dGridManifestations", 0, "colNom"), [Is].EqualTo("Concours d'été"))
+    End Sub
+
+    <Test>
+    Public Sub ModifiesAShowThenDeletesItWithItsRules()
+        Dim id = NewShow("Printemps", "2024-04-20")
+        DbScalar("INSERT INTO manif.critere_participation (code_evenement, code_race, code_categorie) VALUES (" & id & ", 'MO', 'VL')")
+        Dim f = OpenScreen(Of MajEvenement)()
+        SetYear(f, 2024)
+        DoubleClickRow(f, "dBindListeManifestations", "dGridManifestations", 0)
+        Enter(f, "txtNomManifestation", "Printemps régional")
+        Enter(f, "txtDtManifestation", CType(#2024-04-27#, Date?))
+        Click(f, "btnModifManif")
+        Assert.That(DbScalar("SELECT titre || ' ' || date_manifestation || ' ' || user_maj FROM manif.evenement"),
+                    [Is].EqualTo("Printemps régional 2024-04-27 " & Environment.UserName))
+        Assert.That(Cell(f, "dGridManifestations", 0, "colNom"), [Is].EqualTo("Printemps régional"))
+
+        DoubleClickRow(f, "dBindListeManifestations", "dGridManifestations", 0)
+        Click(f, "btnSupprManif")
+        Assert.That(DbScalar("SELECT count(*) FROM manif.evenement"), [Is].EqualTo(0))
+        Assert.That(DbScalar("SELECT count(*) FROM manif.critere_participation"), [Is].EqualTo(0))
+        Assert.That(Ctl(Of DataGridView)(f, "dGridManifestations").Rows.Count, [Is].EqualTo(0))
+    End Sub
+
+    <Test>
+    Public Sub AShowInUseKeepsItsDateAndCannotBeDeleted()
+        Dim withGroup = NewShow("Groupes", "2024-04-20")
+        NewGroup(withGroup, "MO", "Montbéliardes", 1)
+        Dim withAnimal = NewShow("Inscrits", "2024-05-20")
+        NewAnimal(withAnimal)
+        Dim f = OpenScreen(Of MajEvenement)()
+        SetYear(f, 2024)
+        DoubleClickRow(f, "dBindListeManifestations", "dGridManifestations", 0)
+        Assert.That(Ctl(Of Control)(f, "btnSupprManif").Enabled, [Is].False)
+        Assert.That(Ctl(Of Control)(f, "txtDtManifestation").Enabled, [Is].False)
+        Assert.That(Ctl(Of Control)(f, "txtNomManifestation").Enabled, [Is].True)
+
+        ' The rule holds on the object too: Delete leaves a show with animals as it is.
+        Dim evt = EvenementCollection.Load(New GallaTor.Objets.References.Annee(2024)).Single(Function(e) e.IdEvenement = withAnimal)
+        evt.Delete()
+        Assert.That(evt.DataState, [Is].EqualTo(GallaTor.Objets.Core.DataState.None))
+        Assert.That(evt.SaveToDatabase(), [Is].True)
+        Assert.That(DbScalar("SELECT count(*) FROM manif.evenement"), [Is].EqualTo(2))
+    End Sub
+
+    <Test>
+    Public Sub AddsModifiesAndDeletesParticipationRules()
+        NewShow("Printemps", "2024-04-20")
+        Dim f = OpenScreen(Of MajEvenement)()
+        SetYear(f, 2024)
+        Dim grid = Ctl(Of DataGridView)(f, "dGridManifestations")
+        OnDialog(Of MajCriteres)(
+            Sub() Invoke(f, "dGridManifestations_CellClick", grid, New DataGridViewCellEventArgs(3, 0)),
+            Sub(dlg)
+                Click(dlg, "btnNewCritere")
+                Enter(dlg, "cmbRace", "MO")
+                Enter(dlg, "cmbCategorie", "VL")
+                Enter(dlg, "txtAgeMinimum", CType(30D, Decimal?))
+                Click(dlg, "btnAddCritere")
+                Click(dlg, "btnNewCritere")
+                Enter(dlg, "txtTbMinimum", CType(38.5D, Decimal?))
+                Click(dlg, "btnAddCritere")
+                Assert.That(Cell(dlg, "dGridCriteres", 0, "colCodeRace"), [Is].EqualTo("Montbéliarde"))
+                Assert.That(Cell(dlg, "dGridCriteres", 0, "colLibelleAgeMinimum"), [Is].EqualTo("30"))
+
+                DoubleClickRow(dlg, "dBindListeCriteres", "dGridCriteres", 0)
+                Enter(dlg, "txtLaitMinimum", CType(6000D, Decimal?))
+                Click(dlg, "btnModifCritere")
+                DoubleClickRow(dlg, "dBindListeCriteres", "dGridCriteres", 1)
+                Click(dlg, "btnSupprCritere")
+                Assert.That(Ctl(Of DataGridView)(dlg, "dGridCriteres").Rows.Count, [Is].EqualTo(1))
+            End Sub)
+        Assert.That(DbScalar("SELECT string_agg(code_race || code_categorie || ' ' || age_minimum || ' ' || lait_minimum || ' ' || coalesce(tb_minimum, 0), ';') FROM manif.critere_participation"),
+                    [Is].EqualTo("MOVL 30 6000 0"))
+        Assert.That(Cell(f, "dGridManifestations", 0, "NombreCriteres"), [Is].EqualTo(1))
+    End Sub
+
+    <Test>
+    Public Sub RuleBoundsMustBeInOrder()
+        Dim crit As New CritereParticipation With {.AgeMinimum = 36, .AgeMaximum = 24}
+        Assert.That(crit.Validate(), [Is].False)
+        crit.AgeMaximum = Nothing
+        crit.AgePremierVelageMinimum = 30
+        crit.AgePremierVelageMaximum = 20
+        Assert.That(crit.Validate(), [Is].False)
+        crit.AgePremierVelageMaximum = 40
+        Assert.That(crit.Validate(), [Is].True)
+        Assert.That(Messages.Count, [Is].EqualTo(2))
+    End Sub
+
+End Class
