@@ -102,6 +102,8 @@ Public NotInheritable Class AffectationSection
             ' reloading the lists with default selections.
             Me.LoadComboRace(cmbManifestation.GiveSelectedModel(Of Evenement), initRacId)
             Dim rac As Groupe = cmbRace.GiveSelectedModel(Of Groupe)
+            dBindManifestation.DataSource = cmbManifestation.GiveSelectedModel(Of Evenement)
+            dBindRace.DataSource = rac
 
             ' Cleared before the section load so that cmbSection_ValueChanged runs normally,
             ' binding the section details and loading the bovins.

@@ -23,7 +23,7 @@ Public Class ExtractionTests
     ''' Clicks an export button and answers the save dialog (Mono draws it as a form of its own): types file and saves,
     ''' or cancels when file is Nothing. Returns the file name the dialog suggested.
     ''' </summary>
-    Private Function SaveAs(f As Form, button As String, file As String) As String
+    Private Shared Function SaveAs(f As Form, button As String, file As String) As String
         Dim suggested As String = Nothing
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
@@ -43,6 +43,11 @@ Public Class ExtractionTests
         Assert.That(suggested, [Is].Not.Null, "no save dialog")
         Return suggested
     End Function
+
+    <OneTimeTearDown>
+    Public Sub RemoveFolders()
+        PanneauTests.RemoveFolders()
+    End Sub
 
     Private Shared Iterator Function Descendants(c As Control) As IEnumerable(Of Control)
         For Each x As Control In c.Controls

@@ -42,7 +42,7 @@ Public Class PanneauTests
     End Function
 
     <OneTimeTearDown>
-    Public Sub RemoveFolders()
+    Public Shared Sub RemoveFolders()
         If Directory.Exists(Path.Combine(Path.GetTempPath(), "lordaren-tests")) Then Directory.Delete(Path.Combine(Path.GetTempPath(), "lordaren-tests"), True)
     End Sub
 

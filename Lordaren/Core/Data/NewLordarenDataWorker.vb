@@ -92,11 +92,23 @@ Namespace Lordaren.Core.Data
                 conn.Open()
             End If
             Try
-                Using cmd As New NpgsqlCommand(sql, conn, _Current?._Transaction)
+                Dim tx = _Current?._Transaction
+                Using cmd As New NpgsqlCommand(sql, conn, tx)
                     For i = 0 To values.Length - 1
                         cmd.Parameters.AddWithValue("p" & i.ToString(CultureInfo.InvariantCulture), If(values(i), DBNull.Value))
                     Next
-                    Return action(cmd)
+                    If tx Is Nothing Then Return action(cmd)
+                    ' Inside a transaction a failed command is undone alone (savepoint), so the transaction stays usable
+                    ' until its owner rolls it back: the forms still read after a failed save.
+                    tx.Save("cmd")
+                    Try
+                        Dim result = action(cmd)
+                        tx.Release("cmd")
+                        Return result
+                    Catch
+                        tx.Rollback("cmd")
+                        Throw
+                    End Try
                 End Using
             Finally
                 If own Then conn.Dispose()

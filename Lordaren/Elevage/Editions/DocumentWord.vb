@@ -34,7 +34,7 @@ Namespace Lordaren.Elevage.Editions
         End Function
 
         ''' <summary>A full-width bordered table; the first line is the bold header.</summary>
-        Friend Function Tableau(lignes As IEnumerable(Of String())) As W.Table
+        Friend Function Tableau(lignes As List(Of String())) As W.Table
             Dim bordures As New W.TableBorders(
                 New W.TopBorder With {.Val = W.BorderValues.Single, .Size = 4UI},
                 New W.LeftBorder With {.Val = W.BorderValues.Single, .Size = 4UI},
@@ -42,7 +42,8 @@ Namespace Lordaren.Elevage.Editions
                 New W.RightBorder With {.Val = W.BorderValues.Single, .Size = 4UI},
                 New W.InsideHorizontalBorder With {.Val = W.BorderValues.Single, .Size = 4UI},
                 New W.InsideVerticalBorder With {.Val = W.BorderValues.Single, .Size = 4UI})
-            Dim t As New W.Table(New W.TableProperties(bordures, New W.TableWidth With {.Width = "5000", .Type = W.TableWidthUnitValues.Pct}))
+            Dim t As New W.Table(New W.TableProperties(New W.TableWidth With {.Width = "5000", .Type = W.TableWidthUnitValues.Pct}, bordures),
+                                 New W.TableGrid(lignes(0).Select(Function(c) New W.GridColumn())))
             Dim entete = True
             For Each l In lignes
                 Dim gras = entete

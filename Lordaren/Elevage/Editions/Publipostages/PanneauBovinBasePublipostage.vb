@@ -126,6 +126,7 @@ Namespace Lordaren.Elevage.Editions.Publipostages
         ''' and raises RecordPrinted for each animal of a batch that succeeded (action True).</summary>
         Private Sub Traiter(unSeulDocument As Boolean, action As Func(Of List(Of BovinPresente), Boolean))
             Dim liste = _Elements.SelectedItems
+            If liste.Count = 0 Then Return
             Dim lots = If(unSeulDocument, {liste}, liste.Select(Function(b) New List(Of BovinPresente) From {b}).ToArray())
             Dim erreur As String = Nothing
             _NombreElementProcessed = 0
