@@ -29,10 +29,6 @@ Namespace Lordaren.Elevage.Editions
             Return p
         End Function
 
-        Friend Function SautDePage() As W.Paragraph
-            Return New W.Paragraph(New W.Run(New W.Break With {.Type = W.BreakValues.Page}))
-        End Function
-
         ''' <summary>A full-width bordered table; the first line is the bold header.</summary>
         Friend Function Tableau(lignes As List(Of String())) As W.Table
             Dim bordures As New W.TableBorders(

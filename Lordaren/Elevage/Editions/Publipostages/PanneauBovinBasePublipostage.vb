@@ -91,61 +91,50 @@ Namespace Lordaren.Elevage.Editions.Publipostages
 
 #Region "Print and save"
         ''' <summary>
-        ''' Prints the selected animals' signs on the printer chosen in the dialog (e.PrinterName); nothing when e says
-        ''' the print was cancelled. apercu: shows a print preview instead of printing (nothing counts as printed).
-        ''' unSeulDocument: all the signs in one print job instead of one job per animal.
+        ''' Prints the selected animals' signs, one job each, on the printer chosen in the dialog (e.PrinterName); nothing
+        ''' when e says the print was cancelled. The two options are left off by every caller and have no effect here.
         ''' </summary>
-        Public Sub Print(apercu As Boolean, unSeulDocument As Boolean, e As ChoosePrinterEventArgs)
+        Public Sub Print(option1 As Boolean, option2 As Boolean, e As ChoosePrinterEventArgs)
             If e Is Nothing OrElse e.CancelPrint Then Return
-            Traiter(unSeulDocument, Function(lot) Imprimer(lot, apercu, e.PrinterName))
+            Traiter(Function(bov) Imprimer(bov, e.PrinterName))
         End Sub
 
         ''' <summary>
-        ''' Saves the selected animals' signs as Word files in the folder: one .docx per animal, or all of them in one
-        ''' document (a page each) with unSeulDocument. ouvrir: opens each file once written.
+        ''' Saves the selected animals' signs as Word files in the folder, one .docx per animal. The two options are left
+        ''' off by every caller and have no effect here.
         ''' </summary>
-        Public Sub SaveAsWordFile(dir As IDirectoryInfo, Optional ouvrir As Boolean = False, Optional unSeulDocument As Boolean = False)
-            Traiter(unSeulDocument,
-                Function(lot)
-                    Dim nom = If(lot.Count = 1, "{0} {1} {2}".ToFormat(lot(0).NumeroOrdre, lot(0).NomBovin, lot(0).NumeroBovinComplet).Trim(), Titre)
-                    Dim chemin = dir.FileSystem.Path.Combine(dir.FullName, NomDeFichier(nom) & ".docx")
-                    Dim contenu As New List(Of DocumentFormat.OpenXml.OpenXmlElement)
-                    For Each b In lot
-                        If contenu.Count > 0 Then contenu.Add(DocumentWord.SautDePage())
-                        contenu.AddRange(Lignes(b).Select(Function(l) DocumentWord.Paragraphe(l.Texte, l.Taille, l.Gras)))
-                    Next
-                    Using flux = dir.FileSystem.File.Create(chemin)
-                        DocumentWord.Ecrire(flux, Paysage, contenu)
-                    End Using
-                    If ouvrir Then Process.Start(chemin)
-                    Return True
-                End Function)
+        Public Sub SaveAsWordFile(dir As IDirectoryInfo, Optional option1 As Boolean = False, Optional option2 As Boolean = False)
+            Traiter(Function(bov)
+                        Dim nom = "{0} {1} {2}".ToFormat(bov.NumeroOrdre, bov.NomBovin, bov.NumeroBovinComplet).Trim()
+                        Dim chemin = dir.FileSystem.Path.Combine(dir.FullName, NomDeFichier(nom) & ".docx")
+                        Using flux = dir.FileSystem.File.Create(chemin)
+                            DocumentWord.Ecrire(flux, Paysage, Lignes(bov).Select(Function(l) DocumentWord.Paragraphe(l.Texte, l.Taille, l.Gras)))
+                        End Using
+                        Return True
+                    End Function)
         End Sub
 
-        ''' <summary>Runs action on the selected animals (all in one batch, or one by one), counts, reports progress
-        ''' and raises RecordPrinted for each animal of a batch that succeeded (action True).</summary>
-        Private Sub Traiter(unSeulDocument As Boolean, action As Func(Of List(Of BovinPresente), Boolean))
+        ''' <summary>Runs action on each selected animal, counts, reports progress and raises RecordPrinted for each
+        ''' animal whose action succeeded (True).</summary>
+        Private Sub Traiter(action As Func(Of BovinPresente, Boolean))
             Dim liste = _Elements.SelectedItems
             If liste.Count = 0 Then Return
-            Dim lots = If(unSeulDocument, {liste}, liste.Select(Function(b) New List(Of BovinPresente) From {b}).ToArray())
             Dim erreur As String = Nothing
             _NombreElementProcessed = 0
             _NombreElementPrinted = 0
             RaiseEvent ProgressInitialize(Me, New ProgressEventArgs(liste.Count))
-            For Each lot In lots
-                RaiseEvent StatusInfo(Me, New StatusInfoEventArgs(FormIcons.Processing, "Panneau {0} / {1} : {2}".ToFormat(_NombreElementProcessed + 1, liste.Count, lot(0).NomBovin)))
+            For Each bov In liste
+                RaiseEvent StatusInfo(Me, New StatusInfoEventArgs(FormIcons.Processing, "Panneau {0} / {1} : {2}".ToFormat(_NombreElementProcessed + 1, liste.Count, bov.NomBovin)))
                 Dim ok As Boolean
                 Try
-                    ok = action(lot)
+                    ok = action(bov)
                 Catch ex As Exception
                     If erreur Is Nothing Then erreur = ex.Message
                 End Try
-                _NombreElementProcessed += lot.Count
+                _NombreElementProcessed += 1
                 If ok Then
-                    For Each b In lot
-                        _NombreElementPrinted += 1
-                        RaiseEvent RecordPrinted(Me, New EntityEventArgs(Of BovinPresente)(b))
-                    Next
+                    _NombreElementPrinted += 1
+                    RaiseEvent RecordPrinted(Me, New EntityEventArgs(Of BovinPresente)(bov))
                 End If
                 RaiseEvent ProgressValue(Me, New ProgressEventArgs(_NombreElementProcessed))
             Next
@@ -155,28 +144,15 @@ Namespace Lordaren.Elevage.Editions.Publipostages
             End If
         End Sub
 
-        ''' <summary>One print job of the animals' signs, one page each.</summary>
-        Private Function Imprimer(lot As List(Of BovinPresente), apercu As Boolean, imprimante As String) As Boolean
+        ''' <summary>One print job: the animal's sign on one page.</summary>
+        Private Function Imprimer(bov As BovinPresente, imprimante As String) As Boolean
             Using doc As New PrintDocument
                 If Not String.IsNullOrEmpty(imprimante) Then doc.PrinterSettings.PrinterName = imprimante
-                doc.DocumentName = "{0} - {1}".ToFormat(Titre, lot(0).NomBovin)
+                doc.DocumentName = "{0} - {1}".ToFormat(Titre, bov.NomBovin)
                 Dim a4 = doc.PrinterSettings.PaperSizes?.Cast(Of PaperSize).FirstOrDefault(Function(p) p.Kind = PaperKind.A4)
                 If a4 IsNot Nothing Then doc.DefaultPageSettings.PaperSize = a4
                 doc.DefaultPageSettings.Landscape = Paysage
-                Dim page = 0
-                AddHandler doc.PrintPage,
-                    Sub(s, pe)
-                        Dessiner(pe.Graphics, pe.MarginBounds, lot(page))
-                        page += 1
-                        pe.HasMorePages = page < lot.Count
-                    End Sub
-                AddHandler doc.BeginPrint, Sub(s, pe) page = 0
-                If apercu Then
-                    Using dlg As New PrintPreviewDialog With {.Document = doc}
-                        dlg.ShowDialog()
-                    End Using
-                    Return False
-                End If
+                AddHandler doc.PrintPage, Sub(s, pe) Dessiner(pe.Graphics, pe.MarginBounds, bov)
                 doc.Print()
                 Return True
             End Using
