@@ -8,262 +8,215 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
     ''' rule. Ages in months, milk in kg, TB/TA in g/kg.
     ''' </summary>
     Public Class CritereParticipation
-        Inherits ObjetPersistant
+        Inherits LignePersistante
 
         Friend Const SelectSql As String = "SELECT c.id_crit_participation, c.code_evenement, c.code_race, c.code_categorie, c.numero_lactation, c.age_minimum, c.age_maximum, c.lait_minimum, c.lait_meilleur_controle_minimum, c.tb_minimum, c.ta_minimum, c.age_premier_velage_minimum, c.age_premier_velage_maximum, c.commentaire, " &
             "r.libelle_detaille AS race_libelle, k.libelle AS libelle_categorie FROM manif.critere_participation c " &
             "JOIN ref.race r ON r.code_race = c.code_race JOIN ref.categorie_bovin_presente k ON k.code = c.code_categorie "
 
-        Private _IdCritParticipation As Integer
-        Private _CodeEvenement As Integer
-        Private _CodeRace As String = Race.ToutesRaces.CodeRace
-        Private _CodeCategorie As String = CategorieBovinPresente.ToutesCategories.Code
-        Private _Commentaire As String
-        Private _RaceLibelle As String
-        Private _LibelleCategorie As String
-        Private _NumeroLactation As Decimal?
-        Private _AgeMinimum As Decimal?
-        Private _AgeMaximum As Decimal?
-        Private _LaitMinimum As Decimal?
-        Private _LaitMeilleurControleMinimum As Decimal?
-        Private _TbMinimum As Decimal?
-        Private _TaMinimum As Decimal?
-        Private _AgePremierVelageMinimum As Decimal?
-        Private _AgePremierVelageMaximum As Decimal?
+        Public Sub New()
+            MyBase.New("manif.critere_participation", "id_crit_participation", {"code_evenement", "code_race", "code_categorie",
+                "numero_lactation", "age_minimum", "age_maximum", "lait_minimum", "lait_meilleur_controle_minimum", "tb_minimum",
+                "ta_minimum", "age_premier_velage_minimum", "age_premier_velage_maximum", "commentaire"})
+            Affecte("code_evenement", 0)
+            Affecte("code_race", Race.ToutesRaces.CodeRace)
+            Affecte("code_categorie", CategorieBovinPresente.ToutesCategories.Code)
+        End Sub
 
         Public ReadOnly Property IdCritParticipation As Integer
             Get
-                Return _IdCritParticipation
+                Return Cle
             End Get
         End Property
 
         Public Property CodeEvenement As Integer
             Get
-                Return _CodeEvenement
+                Return Valeur(Of Integer)("code_evenement")
             End Get
             Set(value As Integer)
-                SetProperty(_CodeEvenement, value)
+                Affecte("code_evenement", value)
             End Set
         End Property
 
         Public Property CodeRace As String
             Get
-                Return _CodeRace
+                Return Valeur(Of String)("code_race")
             End Get
             Set(value As String)
-                SetProperty(_CodeRace, value)
+                Affecte("code_race", value)
             End Set
         End Property
 
         Public Property CodeCategorie As String
             Get
-                Return _CodeCategorie
+                Return Valeur(Of String)("code_categorie")
             End Get
             Set(value As String)
-                SetProperty(_CodeCategorie, value)
+                Affecte("code_categorie", value)
             End Set
         End Property
 
         Public Property Commentaire As String
             Get
-                Return _Commentaire
+                Return Valeur(Of String)("commentaire")
             End Get
             Set(value As String)
-                SetProperty(_Commentaire, value)
+                Affecte("commentaire", value)
             End Set
         End Property
 
         Public ReadOnly Property RaceLibelle As String
             Get
-                Return _RaceLibelle
+                Return Valeur(Of String)("race_libelle")
             End Get
         End Property
 
         Public ReadOnly Property LibelleCategorie As String
             Get
-                Return _LibelleCategorie
+                Return Valeur(Of String)("libelle_categorie")
             End Get
         End Property
 
         Public Property NumeroLactation As Decimal?
             Get
-                Return _NumeroLactation
+                Return Valeur(Of Decimal?)("numero_lactation")
             End Get
             Set(value As Decimal?)
-                SetProperty(_NumeroLactation, value)
+                Affecte("numero_lactation", value)
             End Set
         End Property
 
         Public ReadOnly Property LibelleNumeroLactation As String
             Get
-                Return LibelleBorne(_NumeroLactation)
+                Return LibelleBorne(NumeroLactation)
             End Get
         End Property
 
         Public Property AgeMinimum As Decimal?
             Get
-                Return _AgeMinimum
+                Return Valeur(Of Decimal?)("age_minimum")
             End Get
             Set(value As Decimal?)
-                SetProperty(_AgeMinimum, value)
+                Affecte("age_minimum", value)
             End Set
         End Property
 
         Public ReadOnly Property LibelleAgeMinimum As String
             Get
-                Return LibelleBorne(_AgeMinimum)
+                Return LibelleBorne(AgeMinimum)
             End Get
         End Property
 
         Public Property AgeMaximum As Decimal?
             Get
-                Return _AgeMaximum
+                Return Valeur(Of Decimal?)("age_maximum")
             End Get
             Set(value As Decimal?)
-                SetProperty(_AgeMaximum, value)
+                Affecte("age_maximum", value)
             End Set
         End Property
 
         Public ReadOnly Property LibelleAgeMaximum As String
             Get
-                Return LibelleBorne(_AgeMaximum)
+                Return LibelleBorne(AgeMaximum)
             End Get
         End Property
 
         Public Property LaitMinimum As Decimal?
             Get
-                Return _LaitMinimum
+                Return Valeur(Of Decimal?)("lait_minimum")
             End Get
             Set(value As Decimal?)
-                SetProperty(_LaitMinimum, value)
+                Affecte("lait_minimum", value)
             End Set
         End Property
 
         Public ReadOnly Property LibelleLaitMinimum As String
             Get
-                Return LibelleBorne(_LaitMinimum)
+                Return LibelleBorne(LaitMinimum)
             End Get
         End Property
 
         Public Property LaitMeilleurControleMinimum As Decimal?
             Get
-                Return _LaitMeilleurControleMinimum
+                Return Valeur(Of Decimal?)("lait_meilleur_controle_minimum")
             End Get
             Set(value As Decimal?)
-                SetProperty(_LaitMeilleurControleMinimum, value)
+                Affecte("lait_meilleur_controle_minimum", value)
             End Set
         End Property
 
         Public ReadOnly Property LibelleLaitMeilleurControleMinimum As String
             Get
-                Return LibelleBorne(_LaitMeilleurControleMinimum)
+                Return LibelleBorne(LaitMeilleurControleMinimum)
             End Get
         End Property
 
         Public Property TbMinimum As Decimal?
             Get
-                Return _TbMinimum
+                Return Valeur(Of Decimal?)("tb_minimum")
             End Get
             Set(value As Decimal?)
-                SetProperty(_TbMinimum, value)
+                Affecte("tb_minimum", value)
             End Set
         End Property
 
         Public ReadOnly Property LibelleTbMinimum As String
             Get
-                Return LibelleBorne(_TbMinimum)
+                Return LibelleBorne(TbMinimum)
             End Get
         End Property
 
         Public Property TaMinimum As Decimal?
             Get
-                Return _TaMinimum
+                Return Valeur(Of Decimal?)("ta_minimum")
             End Get
             Set(value As Decimal?)
-                SetProperty(_TaMinimum, value)
+                Affecte("ta_minimum", value)
             End Set
         End Property
 
         Public ReadOnly Property LibelleTaMinimum As String
             Get
-                Return LibelleBorne(_TaMinimum)
+                Return LibelleBorne(TaMinimum)
             End Get
         End Property
 
         Public Property AgePremierVelageMinimum As Decimal?
             Get
-                Return _AgePremierVelageMinimum
+                Return Valeur(Of Decimal?)("age_premier_velage_minimum")
             End Get
             Set(value As Decimal?)
-                SetProperty(_AgePremierVelageMinimum, value)
+                Affecte("age_premier_velage_minimum", value)
             End Set
         End Property
 
         Public ReadOnly Property LibelleAgePremierVelageMinimum As String
             Get
-                Return LibelleBorne(_AgePremierVelageMinimum)
+                Return LibelleBorne(AgePremierVelageMinimum)
             End Get
         End Property
 
         Public Property AgePremierVelageMaximum As Decimal?
             Get
-                Return _AgePremierVelageMaximum
+                Return Valeur(Of Decimal?)("age_premier_velage_maximum")
             End Get
             Set(value As Decimal?)
-                SetProperty(_AgePremierVelageMaximum, value)
+                Affecte("age_premier_velage_maximum", value)
             End Set
         End Property
 
         Public ReadOnly Property LibelleAgePremierVelageMaximum As String
             Get
-                Return LibelleBorne(_AgePremierVelageMaximum)
+                Return LibelleBorne(AgePremierVelageMaximum)
             End Get
         End Property
-
-        Friend Sub FromRow(r As DataRow)
-            _IdCritParticipation = CInt(r("id_crit_participation"))
-            _CodeEvenement = CInt(r("code_evenement"))
-            _CodeRace = CStr(r("code_race"))
-            _CodeCategorie = CStr(r("code_categorie"))
-            _Commentaire = NewLordarenDataWorker.Field(Of String)(r, "commentaire")
-            _RaceLibelle = CStr(r("race_libelle"))
-            _LibelleCategorie = CStr(r("libelle_categorie"))
-            _NumeroLactation = NewLordarenDataWorker.Field(Of Decimal?)(r, "numero_lactation")
-            _AgeMinimum = NewLordarenDataWorker.Field(Of Decimal?)(r, "age_minimum")
-            _AgeMaximum = NewLordarenDataWorker.Field(Of Decimal?)(r, "age_maximum")
-            _LaitMinimum = NewLordarenDataWorker.Field(Of Decimal?)(r, "lait_minimum")
-            _LaitMeilleurControleMinimum = NewLordarenDataWorker.Field(Of Decimal?)(r, "lait_meilleur_controle_minimum")
-            _TbMinimum = NewLordarenDataWorker.Field(Of Decimal?)(r, "tb_minimum")
-            _TaMinimum = NewLordarenDataWorker.Field(Of Decimal?)(r, "ta_minimum")
-            _AgePremierVelageMinimum = NewLordarenDataWorker.Field(Of Decimal?)(r, "age_premier_velage_minimum")
-            _AgePremierVelageMaximum = NewLordarenDataWorker.Field(Of Decimal?)(r, "age_premier_velage_maximum")
-            MarkLoaded()
-        End Sub
 
         Public Overrides Function Validate() As Boolean
             If AgeMinimum > AgeMaximum Then Return Refuse("L'âge minimum dépasse l'âge maximum.")
             If AgePremierVelageMinimum > AgePremierVelageMaximum Then Return Refuse("L'âge minimum au premier vêlage dépasse l'âge maximum.")
             Return True
         End Function
-
-        Private Function Values() As Object()
-            Return {CodeEvenement, CodeRace, CodeCategorie, NumeroLactation, AgeMinimum, AgeMaximum, LaitMinimum, LaitMeilleurControleMinimum, TbMinimum, TaMinimum, AgePremierVelageMinimum, AgePremierVelageMaximum, Commentaire}
-        End Function
-
-        Protected Overrides Sub InsertRow()
-            _IdCritParticipation = CInt(NewLordarenDataWorker.Scalar("INSERT INTO manif.critere_participation (code_evenement, code_race, code_categorie, numero_lactation, age_minimum, age_maximum, lait_minimum, lait_meilleur_controle_minimum, tb_minimum, ta_minimum, age_premier_velage_minimum, age_premier_velage_maximum, commentaire, " &
-                "user_creation, date_creation, user_maj, date_maj) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p14, @p13, @p14) RETURNING id_crit_participation",
-                Values().Concat({Environment.UserName, Now}).ToArray()))
-        End Sub
-
-        Protected Overrides Sub UpdateRow()
-            NewLordarenDataWorker.Execute("UPDATE manif.critere_participation SET code_evenement = @p0, code_race = @p1, code_categorie = @p2, numero_lactation = @p3, age_minimum = @p4, age_maximum = @p5, lait_minimum = @p6, lait_meilleur_controle_minimum = @p7, tb_minimum = @p8, ta_minimum = @p9, age_premier_velage_minimum = @p10, age_premier_velage_maximum = @p11, commentaire = @p12, " &
-                "user_maj = @p13, date_maj = @p14 WHERE id_crit_participation = @p15", Values().Concat({Environment.UserName, Now, IdCritParticipation}).ToArray())
-        End Sub
-
-        Protected Overrides Sub DeleteRow()
-            NewLordarenDataWorker.Execute("DELETE FROM manif.critere_participation WHERE id_crit_participation = @p0", IdCritParticipation)
-        End Sub
 
         Protected Overrides Sub ReadRow()
             FromRow(NewLordarenDataWorker.Query(SelectSql & "WHERE c.id_crit_participation = @p0", IdCritParticipation).Rows(0))
@@ -277,9 +230,7 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
         ''' <summary>The rules of a show, in the order they were made.</summary>
         Public Shared Function Load(evt As Evenement) As CritereParticipationCollection
             Dim col As New CritereParticipationCollection
-            For Each r As DataRow In NewLordarenDataWorker.Query(CritereParticipation.SelectSql & "WHERE c.code_evenement = @p0 ORDER BY c.id_crit_participation", evt.IdEvenement).Rows
-                Dim crit As New CritereParticipation
-                crit.FromRow(r)
+            For Each crit In LignePersistante.Charge(Of CritereParticipation)(CritereParticipation.SelectSql & "WHERE c.code_evenement = @p0 ORDER BY c.id_crit_participation", evt.IdEvenement)
                 col.Add(crit)
             Next
             Return col

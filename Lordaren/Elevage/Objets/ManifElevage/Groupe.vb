@@ -7,37 +7,36 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
     ''' (Race.ToutesRaces), split into sections. In use (EstUtilise) when animals are assigned to one of its sections.
     ''' </summary>
     Public Class Groupe
-        Inherits ObjetPersistant
+        Inherits LignePersistante
 
         Friend Const SelectSql As String = "SELECT g.id_groupe, g.code_evenement, g.code_race, g.titre, g.ordre, g.catalogue_envoye, " &
             "g.date_envoi_catalogue, r.libelle_detaille, EXISTS (SELECT 1 FROM manif.bovin_presente b JOIN manif.section s " &
             "ON s.id_section = b.code_section WHERE s.code_groupe = g.id_groupe) AS est_utilise " &
             "FROM manif.groupe g JOIN ref.race r ON r.code_race = g.code_race "
 
-        Private _IdGroupe As Integer
-        Private _CodeEvenement As Integer
-        Private _CodeRace As String = Race.ToutesRaces.CodeRace
-        Private _RaceLibelleDetaille As String
-        Private _Titre As String
-        Private _Ordre As Integer
-        Private _CatalogueEnvoye As Boolean
-        Private _DateEnvoiCatalogue As Date?
-        Private _EstUtilise As Boolean
         Private _IsAllGroup As Boolean
         Private _Manifestation As Evenement
 
+        Public Sub New()
+            MyBase.New("manif.groupe", "id_groupe", {"code_evenement", "code_race", "titre", "ordre", "catalogue_envoye", "date_envoi_catalogue"})
+            Affecte("code_evenement", 0)
+            Affecte("code_race", Race.ToutesRaces.CodeRace)
+            Affecte("ordre", 0)
+            Affecte("catalogue_envoye", False)
+        End Sub
+
         Public ReadOnly Property IdGroupe As Integer
             Get
-                Return _IdGroupe
+                Return Cle
             End Get
         End Property
 
         Public Property CodeEvenement As Integer
             Get
-                Return _CodeEvenement
+                Return Valeur(Of Integer)("code_evenement")
             End Get
             Set(value As Integer)
-                If SetProperty(_CodeEvenement, value) Then _Manifestation = Nothing
+                If Affecte("code_evenement", value) Then _Manifestation = Nothing
             End Set
         End Property
 
@@ -51,53 +50,53 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
 
         Public Property CodeRace As String
             Get
-                Return _CodeRace
+                Return Valeur(Of String)("code_race")
             End Get
             Set(value As String)
-                SetProperty(_CodeRace, value)
+                Affecte("code_race", value)
             End Set
         End Property
 
         Public ReadOnly Property RaceLibelleDetaille As String
             Get
-                Return _RaceLibelleDetaille
+                Return Valeur(Of String)("libelle_detaille")
             End Get
         End Property
 
         Public Property Titre As String
             Get
-                Return _Titre
+                Return Valeur(Of String)("titre")
             End Get
             Set(value As String)
-                SetProperty(_Titre, value)
+                Affecte("titre", value)
             End Set
         End Property
 
         Public Property Ordre As Integer
             Get
-                Return _Ordre
+                Return Valeur(Of Integer)("ordre")
             End Get
             Set(value As Integer)
-                SetProperty(_Ordre, value)
+                Affecte("ordre", value)
             End Set
         End Property
 
         Public ReadOnly Property CatalogueEnvoye As Boolean
             Get
-                Return _CatalogueEnvoye
+                Return Valeur(Of Boolean)("catalogue_envoye")
             End Get
         End Property
 
         Public ReadOnly Property DateEnvoiCatalogue As Date?
             Get
-                Return _DateEnvoiCatalogue
+                Return Valeur(Of Date?)("date_envoi_catalogue")
             End Get
         End Property
 
         ''' <summary>Animals are assigned to one of its sections: it can't be deleted.</summary>
         Public ReadOnly Property EstUtilise As Boolean
             Get
-                Return _EstUtilise
+                Return Valeur(Of Boolean)("est_utilise")
             End Get
         End Property
 
@@ -118,39 +117,22 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
 
         ''' <summary>Marks the catalogue sent today (saved by SaveToDatabase).</summary>
         Public Sub EnvoyerCatalogue()
-            SetProperty(_CatalogueEnvoye, True, NameOf(CatalogueEnvoye))
-            SetProperty(_DateEnvoiCatalogue, Date.Today, NameOf(DateEnvoiCatalogue))
+            Affecte("catalogue_envoye", True, NameOf(CatalogueEnvoye))
+            Affecte("date_envoi_catalogue", Date.Today, NameOf(DateEnvoiCatalogue))
         End Sub
 
         Public Sub AnnulerEnvoiCatalogue()
-            SetProperty(_CatalogueEnvoye, False, NameOf(CatalogueEnvoye))
-            SetProperty(_DateEnvoiCatalogue, Nothing, NameOf(DateEnvoiCatalogue))
-        End Sub
-
-        Friend Sub FromRow(r As DataRow)
-            _IdGroupe = CInt(r("id_groupe"))
-            _CodeEvenement = CInt(r("code_evenement"))
-            _CodeRace = CStr(r("code_race"))
-            _RaceLibelleDetaille = CStr(r("libelle_detaille"))
-            _Titre = CStr(r("titre"))
-            _Ordre = CInt(r("ordre"))
-            _CatalogueEnvoye = CBool(r("catalogue_envoye"))
-            _DateEnvoiCatalogue = NewLordarenDataWorker.Field(Of Date?)(r, "date_envoi_catalogue")
-            _EstUtilise = CBool(r("est_utilise"))
-            MarkLoaded()
+            Affecte("catalogue_envoye", False, NameOf(CatalogueEnvoye))
+            Affecte("date_envoi_catalogue", Nothing, NameOf(DateEnvoiCatalogue))
         End Sub
 
         Friend Shared Function Load(id As Integer) As Groupe
-            Dim rows = NewLordarenDataWorker.Query(SelectSql & "WHERE g.id_groupe = @p0", id).Rows
-            If rows.Count = 0 Then Return Nothing
-            Dim grp As New Groupe
-            grp.FromRow(rows(0))
-            Return grp
+            Return Charge(Of Groupe)(SelectSql & "WHERE g.id_groupe = @p0", id).FirstOrDefault()
         End Function
 
         Friend Shared Function AllGroup(evt As Evenement) As Groupe
-            Dim grp As New Groupe With {._IsAllGroup = True, ._CodeEvenement = evt.IdEvenement, ._Manifestation = evt,
-                ._RaceLibelleDetaille = Race.ToutesRaces.LibelleDetaille, ._Titre = "[Tous]"}
+            Dim grp As New Groupe With {.CodeEvenement = evt.IdEvenement, ._Manifestation = evt, ._IsAllGroup = True, .Titre = "[Tous]"}
+            grp.Affecte("libelle_detaille", Race.ToutesRaces.LibelleDetaille)
             grp.MarkLoaded()
             Return grp
         End Function
@@ -168,25 +150,6 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
                 Return
             End If
             MyBase.Delete()
-        End Sub
-
-        Private Function Values() As Object()
-            Return {CodeEvenement, CodeRace, Titre, Ordre, CatalogueEnvoye, DateEnvoiCatalogue, Environment.UserName, Now}
-        End Function
-
-        Protected Overrides Sub InsertRow()
-            _IdGroupe = CInt(NewLordarenDataWorker.Scalar("INSERT INTO manif.groupe (code_evenement, code_race, titre, ordre, catalogue_envoye, " &
-                "date_envoi_catalogue, user_creation, date_creation, user_maj, date_maj) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p6, @p7) " &
-                "RETURNING id_groupe", Values()))
-        End Sub
-
-        Protected Overrides Sub UpdateRow()
-            NewLordarenDataWorker.Execute("UPDATE manif.groupe SET code_evenement = @p0, code_race = @p1, titre = @p2, ordre = @p3, catalogue_envoye = @p4, " &
-                "date_envoi_catalogue = @p5, user_maj = @p6, date_maj = @p7 WHERE id_groupe = @p8", Values().Concat({IdGroupe}).ToArray())
-        End Sub
-
-        Protected Overrides Sub DeleteRow()
-            NewLordarenDataWorker.Execute("DELETE FROM manif.groupe WHERE id_groupe = @p0", IdGroupe)
         End Sub
 
         Protected Overrides Sub ReadRow()
@@ -210,9 +173,7 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
         Public Shared Function Load(evt As Evenement, Optional withAll As Boolean = False) As GroupeCollection
             Dim col As New GroupeCollection
             If withAll Then col.Add(Groupe.AllGroup(evt))
-            For Each r As DataRow In NewLordarenDataWorker.Query(Groupe.SelectSql & "WHERE g.code_evenement = @p0 ORDER BY g.ordre, g.id_groupe", evt.IdEvenement).Rows
-                Dim grp As New Groupe
-                grp.FromRow(r)
+            For Each grp In LignePersistante.Charge(Of Groupe)(Groupe.SelectSql & "WHERE g.code_evenement = @p0 ORDER BY g.ordre, g.id_groupe", evt.IdEvenement)
                 col.Add(grp)
             Next
             Return col

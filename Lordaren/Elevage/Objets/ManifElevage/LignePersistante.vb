@@ -60,14 +60,20 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
             Return DirectCast(Convert.ChangeType(v, If(Nullable.GetUnderlyingType(GetType(T)), GetType(T)), CultureInfo.InvariantCulture), T)
         End Function
 
-        ''' <summary>Sets a column's value (an empty text is Nothing); a change marks a clean object modified.</summary>
-        Protected Sub Affecte(colonne As String, value As Object, <CallerMemberName> Optional name As String = Nothing)
+        ''' <summary>Sets a column's value (an empty text is Nothing); a change marks a clean object modified and returns True.</summary>
+        Protected Function Affecte(colonne As String, value As Object, <CallerMemberName> Optional name As String = Nothing) As Boolean
             If TypeOf value Is String AndAlso CStr(value) = "" Then value = Nothing
-            If Object.Equals(Valeur(Of Object)(colonne), value) Then Return
+            If Object.Equals(Valeur(Of Object)(colonne), value) Then Return False
             _Valeurs(colonne) = value
             MarqueModifie()
             OnPropertyChanged(name)
-        End Sub
+            Return True
+        End Function
+
+        ''' <summary>The value InsertRow/UpdateRow write for a listed column: its own value unless overridden.</summary>
+        Protected Overridable Function ValeurEcrite(colonne As String) As Object
+            Return Valeur(Of Object)(colonne)
+        End Function
 
         Protected Sub MarqueModifie()
             If DataState = DataState.None Then SetDataState(DataState.Modified)
@@ -82,13 +88,24 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
             MarkLoaded()
         End Sub
 
+        ''' <summary>An object filled from each row of the query.</summary>
+        Friend Shared Function Charge(Of T As {LignePersistante, New})(sql As String, ParamArray values As Object()) As List(Of T)
+            Dim list As New List(Of T)
+            For Each r As DataRow In NewLordarenDataWorker.Query(sql, values).Rows
+                Dim o As New T
+                o.FromRow(r)
+                list.Add(o)
+            Next
+            Return list
+        End Function
+
         Protected Overrides Sub InsertRow()
             Dim cols = _Colonnes.Concat({"user_creation", "date_creation", "user_maj", "date_maj"}).ToArray()
             Dim maintenant = Now
-            Dim values = _Colonnes.Select(Function(c) Valeur(Of Object)(c)).Concat(New Object() {Environment.UserName, maintenant, Environment.UserName, maintenant}).ToArray()
+            Dim values = _Colonnes.Select(AddressOf ValeurEcrite).Concat(New Object() {Environment.UserName, maintenant, Environment.UserName, maintenant}).ToArray()
             Dim id = NewLordarenDataWorker.Scalar("INSERT INTO " & _Table & " (" & String.Join(", ", cols) & ") VALUES (" &
                 String.Join(", ", cols.Select(Function(c, i) "@p" & i)) & ") RETURNING " & _Cle, values)
-            For i = 0 To cols.Length - 1
+            For i = _Colonnes.Length To cols.Length - 1
                 _Valeurs(cols(i)) = values(i)
             Next
             _Valeurs(_Cle) = id
@@ -97,7 +114,7 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
         Protected Overrides Sub UpdateRow()
             Dim n = _Colonnes.Length
             Dim maintenant = Now
-            Dim values = _Colonnes.Select(Function(c) Valeur(Of Object)(c)).Concat(New Object() {Environment.UserName, maintenant, Cle}).ToArray()
+            Dim values = _Colonnes.Select(AddressOf ValeurEcrite).Concat(New Object() {Environment.UserName, maintenant, Cle}).ToArray()
             NewLordarenDataWorker.Execute("UPDATE " & _Table & " SET " & String.Join(", ", _Colonnes.Select(Function(c, i) c & " = @p" & i)) &
                 ", user_maj = @p" & n & ", date_maj = @p" & (n + 1) & " WHERE " & _Cle & " = @p" & (n + 2), values)
             _Valeurs("user_maj") = Environment.UserName

@@ -7,7 +7,7 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
     ''' number range and an age range in months; an empty bound accepts everything. In use when animals are assigned.
     ''' </summary>
     Public Class Section
-        Inherits ObjetPersistant
+        Inherits LignePersistante
 
         Private Const Tous As String = "[Tous]"
 
@@ -16,33 +16,30 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
             "(SELECT count(*) FROM manif.bovin_presente b WHERE b.code_section = s.id_section) AS nb_bovins_affectes " &
             "FROM manif.section s JOIN ref.categorie_bovin_presente k ON k.code = s.code_categorie "
 
-        Private _IdSection As Integer
-        Private _CodeGroupe As Integer
         Private _GroupeRace As Groupe
-        Private _Description As String
-        Private _NumOrdre As Integer
-        Private _CodeCategorie As String = CategorieBovinPresente.ToutesCategories.Code
-        Private _LibelleCategorie As String
-        Private _Sexe As Sexe = Sexe.Tous
-        Private _NumeroLactationMinimum As Decimal?
-        Private _NumeroLactationMaximum As Decimal?
-        Private _AgeMinimum As Decimal?
-        Private _AgeMaximum As Decimal?
-        Private _NbBovinsAffectes As Integer
         Private _IsAllSection As Boolean
+
+        Public Sub New()
+            MyBase.New("manif.section", "id_section", {"code_groupe", "description", "num_ordre", "code_categorie", "sexe",
+                "numero_lactation_minimum", "numero_lactation_maximum", "age_minimum", "age_maximum"})
+            Affecte("code_groupe", 0)
+            Affecte("num_ordre", 0)
+            Affecte("code_categorie", CategorieBovinPresente.ToutesCategories.Code)
+            Affecte("sexe", CInt(Sexe.Tous))
+        End Sub
 
         Public ReadOnly Property IdSection As Integer
             Get
-                Return _IdSection
+                Return Cle
             End Get
         End Property
 
         Public Property CodeGroupe As Integer
             Get
-                Return _CodeGroupe
+                Return Valeur(Of Integer)("code_groupe")
             End Get
             Set(value As Integer)
-                If SetProperty(_CodeGroupe, value) Then _GroupeRace = Nothing
+                If Affecte("code_groupe", value) Then _GroupeRace = Nothing
             End Set
         End Property
 
@@ -56,50 +53,50 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
 
         Public Property Description As String
             Get
-                Return _Description
+                Return Valeur(Of String)("description")
             End Get
             Set(value As String)
-                SetProperty(_Description, value)
+                Affecte("description", value)
             End Set
         End Property
 
         Public Property NumOrdre As Integer
             Get
-                Return _NumOrdre
+                Return Valeur(Of Integer)("num_ordre")
             End Get
             Set(value As Integer)
-                SetProperty(_NumOrdre, value)
+                Affecte("num_ordre", value)
             End Set
         End Property
 
         ''' <summary>The category code; CategorieBovinPresente.ToutesCategories for all.</summary>
         Public Property CodeCategorie As String
             Get
-                Return _CodeCategorie
+                Return Valeur(Of String)("code_categorie")
             End Get
             Set(value As String)
-                SetProperty(_CodeCategorie, value)
+                Affecte("code_categorie", value)
             End Set
         End Property
 
         Public ReadOnly Property LibelleCategorie As String
             Get
-                Return _LibelleCategorie
+                Return Valeur(Of String)("libelle")
             End Get
         End Property
 
         Public Property Sexe As Sexe
             Get
-                Return _Sexe
+                Return CType(Valeur(Of Integer)("sexe"), Sexe)
             End Get
             Set(value As Sexe)
-                SetProperty(_Sexe, value)
+                Affecte("sexe", CInt(value))
             End Set
         End Property
 
         Public ReadOnly Property SexeLibelle As String
             Get
-                Select Case _Sexe
+                Select Case Sexe
                     Case Sexe.Male : Return "Mâle"
                     Case Sexe.Femelle : Return "Femelle"
                     Case Else : Return Tous
@@ -109,75 +106,75 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
 
         Public Property NumeroLactationMinimum As Decimal?
             Get
-                Return _NumeroLactationMinimum
+                Return Valeur(Of Decimal?)("numero_lactation_minimum")
             End Get
             Set(value As Decimal?)
-                SetProperty(_NumeroLactationMinimum, value)
+                Affecte("numero_lactation_minimum", value)
             End Set
         End Property
 
         Public Property NumeroLactationMaximum As Decimal?
             Get
-                Return _NumeroLactationMaximum
+                Return Valeur(Of Decimal?)("numero_lactation_maximum")
             End Get
             Set(value As Decimal?)
-                SetProperty(_NumeroLactationMaximum, value)
+                Affecte("numero_lactation_maximum", value)
             End Set
         End Property
 
         ''' <summary>Minimum age in months at the show's date.</summary>
         Public Property AgeMinimum As Decimal?
             Get
-                Return _AgeMinimum
+                Return Valeur(Of Decimal?)("age_minimum")
             End Get
             Set(value As Decimal?)
-                SetProperty(_AgeMinimum, value)
+                Affecte("age_minimum", value)
             End Set
         End Property
 
         Public Property AgeMaximum As Decimal?
             Get
-                Return _AgeMaximum
+                Return Valeur(Of Decimal?)("age_maximum")
             End Get
             Set(value As Decimal?)
-                SetProperty(_AgeMaximum, value)
+                Affecte("age_maximum", value)
             End Set
         End Property
 
         Public ReadOnly Property LibelleNumeroLactationMinimum As String
             Get
-                Return LibelleBorne(_NumeroLactationMinimum, Tous)
+                Return LibelleBorne(NumeroLactationMinimum, Tous)
             End Get
         End Property
 
         Public ReadOnly Property LibelleNumeroLactationMaximum As String
             Get
-                Return LibelleBorne(_NumeroLactationMaximum, Tous)
+                Return LibelleBorne(NumeroLactationMaximum, Tous)
             End Get
         End Property
 
         Public ReadOnly Property LibelleAgeMinimum As String
             Get
-                Return LibelleBorne(_AgeMinimum, Tous)
+                Return LibelleBorne(AgeMinimum, Tous)
             End Get
         End Property
 
         Public ReadOnly Property LibelleAgeMaximum As String
             Get
-                Return LibelleBorne(_AgeMaximum, Tous)
+                Return LibelleBorne(AgeMaximum, Tous)
             End Get
         End Property
 
         Public ReadOnly Property NbBovinsAffectes As Integer
             Get
-                Return _NbBovinsAffectes
+                Return Valeur(Of Integer)("nb_bovins_affectes")
             End Get
         End Property
 
         ''' <summary>Animals are assigned to it: it can't be deleted.</summary>
         Public ReadOnly Property EstUtilise As Boolean
             Get
-                Return _NbBovinsAffectes > 0
+                Return NbBovinsAffectes > 0
             End Get
         End Property
 
@@ -190,27 +187,11 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
 
         ''' <summary>All the sections of a group: accepts every animal of the group.</summary>
         Public Shared Function AllSection(groupe As Groupe) As Section
-            Dim sec As New Section With {._IsAllSection = True, ._CodeGroupe = groupe.IdGroupe, ._GroupeRace = groupe, ._Description = "[Toutes]",
-                ._LibelleCategorie = CategorieBovinPresente.ToutesCategories.Libelle}
+            Dim sec As New Section With {.CodeGroupe = groupe.IdGroupe, ._GroupeRace = groupe, ._IsAllSection = True, .Description = "[Toutes]"}
+            sec.Affecte("libelle", CategorieBovinPresente.ToutesCategories.Libelle)
             sec.MarkLoaded()
             Return sec
         End Function
-
-        Friend Sub FromRow(r As DataRow)
-            _IdSection = CInt(r("id_section"))
-            _CodeGroupe = CInt(r("code_groupe"))
-            _Description = CStr(r("description"))
-            _NumOrdre = CInt(r("num_ordre"))
-            _CodeCategorie = CStr(r("code_categorie"))
-            _LibelleCategorie = CStr(r("libelle"))
-            _Sexe = CType(CInt(r("sexe")), Sexe)
-            _NumeroLactationMinimum = NewLordarenDataWorker.Field(Of Decimal?)(r, "numero_lactation_minimum")
-            _NumeroLactationMaximum = NewLordarenDataWorker.Field(Of Decimal?)(r, "numero_lactation_maximum")
-            _AgeMinimum = NewLordarenDataWorker.Field(Of Decimal?)(r, "age_minimum")
-            _AgeMaximum = NewLordarenDataWorker.Field(Of Decimal?)(r, "age_maximum")
-            _NbBovinsAffectes = CInt(r("nb_bovins_affectes"))
-            MarkLoaded()
-        End Sub
 
         Public Overrides Function Validate() As Boolean
             If String.IsNullOrWhiteSpace(Description) Then Return Refuse("La description de la section est obligatoire.")
@@ -226,27 +207,6 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
                 Return
             End If
             MyBase.Delete()
-        End Sub
-
-        Private Function Values() As Object()
-            Return {CodeGroupe, Description, NumOrdre, CodeCategorie, CInt(Sexe), NumeroLactationMinimum, NumeroLactationMaximum,
-                AgeMinimum, AgeMaximum, Environment.UserName, Now}
-        End Function
-
-        Protected Overrides Sub InsertRow()
-            _IdSection = CInt(NewLordarenDataWorker.Scalar("INSERT INTO manif.section (code_groupe, description, num_ordre, code_categorie, sexe, " &
-                "numero_lactation_minimum, numero_lactation_maximum, age_minimum, age_maximum, user_creation, date_creation, user_maj, date_maj) " &
-                "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p9, @p10) RETURNING id_section", Values()))
-        End Sub
-
-        Protected Overrides Sub UpdateRow()
-            NewLordarenDataWorker.Execute("UPDATE manif.section SET code_groupe = @p0, description = @p1, num_ordre = @p2, code_categorie = @p3, " &
-                "sexe = @p4, numero_lactation_minimum = @p5, numero_lactation_maximum = @p6, age_minimum = @p7, age_maximum = @p8, " &
-                "user_maj = @p9, date_maj = @p10 WHERE id_section = @p11", Values().Concat({IdSection}).ToArray())
-        End Sub
-
-        Protected Overrides Sub DeleteRow()
-            NewLordarenDataWorker.Execute("DELETE FROM manif.section WHERE id_section = @p0", IdSection)
         End Sub
 
         Protected Overrides Sub ReadRow()
@@ -270,9 +230,7 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
         Public Shared Function Load(groupe As Groupe, withAll As Boolean) As SectionCollection
             Dim col As New SectionCollection
             If withAll Then col.Add(Section.AllSection(groupe))
-            For Each r As DataRow In NewLordarenDataWorker.Query(Section.SelectSql & "WHERE s.code_groupe = @p0 ORDER BY s.num_ordre, s.id_section", groupe.IdGroupe).Rows
-                Dim sec As New Section
-                sec.FromRow(r)
+            For Each sec In LignePersistante.Charge(Of Section)(Section.SelectSql & "WHERE s.code_groupe = @p0 ORDER BY s.num_ordre, s.id_section", groupe.IdGroupe)
                 col.Add(sec)
             Next
             Return col
