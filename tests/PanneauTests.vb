@@ -55,6 +55,16 @@ Public Class PanneauTests
         End Using
     End Function
 
+    ''' <summary>The lines of the newest job the print queue keeps (PostScript to PDF to text: Ghostscript, Poppler).</summary>
+    Private Shared Function LastPrintedLines() As List(Of String)
+        Dim ps = New DirectoryInfo("/var/spool/cups").GetFiles("d*").OrderBy(Function(x) x.Name).Last().FullName
+        Dim pdf = Path.GetTempFileName()
+        Process.Start("ps2pdf", ps & " " & pdf).WaitForExit()
+        Using p = Process.Start(New ProcessStartInfo("pdftotext", pdf & " -") With {.RedirectStandardOutput = True, .UseShellExecute = False})
+            Return p.StandardOutput.ReadToEnd().Split({ControlChars.Lf, ControlChars.FormFeed}, StringSplitOptions.RemoveEmptyEntries).ToList()
+        End Using
+    End Function
+
     Private Shared Function WordTexts(file As String) As List(Of String)
         Using d = WordprocessingDocument.Open(file, False)
             Return d.MainDocumentPart.Document.Body.Descendants(Of W.Text)().Select(Function(t) t.Text).ToList()
@@ -102,6 +112,7 @@ Public Class PanneauTests
                                              Click(dlg, "Btn_OK")
                                          End Sub)
         Assert.That(PrintJobs(), [Is].EqualTo(jobs + 1))
+        Assert.That(LastPrintedLines(), [Is].EqualTo({"02", "PEPITE", "FR 6712340002", "PH - Génisse", "Vaches", "EARL DU MOULIN", "OBERNAI"}))
 
         Dim dir = NewFolder()
         OnDialog(Of ChoosePanneauDialog)(Sub() Click(f, "Btn_SavePanneauBovin"),

@@ -158,13 +158,16 @@ Namespace Lordaren.Elevage.Editions.Publipostages
             End Using
         End Function
 
-        ''' <summary>Draws the sign's lines centred in the zone, inside a frame.</summary>
-        Private Sub Dessiner(g As Graphics, zone As Rectangle, bov As BovinPresente)
+        ''' <summary>Draws the sign's lines centred in the margins (hundredths of an inch), inside a frame. It draws in
+        ''' points: Mono's printer graphics place and size text in points whatever the page unit.</summary>
+        Private Sub Dessiner(g As Graphics, marges As Rectangle, bov As BovinPresente)
+            g.PageUnit = GraphicsUnit.Point
+            Dim zone As New RectangleF(marges.X * 0.72F, marges.Y * 0.72F, marges.Width * 0.72F, marges.Height * 0.72F)
             Dim l = Lignes(bov).ToList()
             Dim polices = l.Select(Function(x) New Font("Arial", x.Taille, If(x.Gras, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Point)).ToList()
             Dim hauteurs = polices.Select(Function(f) f.GetHeight(g)).ToList()
             Dim y = zone.Top + (zone.Height - hauteurs.Sum()) / 2
-            g.DrawRectangle(Pens.Black, zone)
+            g.DrawRectangle(Pens.Black, zone.X, zone.Y, zone.Width, zone.Height)
             Using fmt As New StringFormat With {.Alignment = StringAlignment.Center}
                 For i = 0 To l.Count - 1
                     g.DrawString(l(i).Texte, polices(i), Brushes.Black, New RectangleF(zone.Left, y, zone.Width, hauteurs(i)), fmt)
