@@ -15,7 +15,7 @@ fi
 dotnet build LordarenElevage.sln -nologo -v:q
 runner=$(ls -d ~/.nuget/packages/nunit.consolerunner/3.16.3/tools/nunit3-console.exe)
 rc=0
-MONO_IOMAP=all mono "$runner" tests/bin/Debug/net48/Tests.dll --noheader --result=TestResult.xml || rc=$?
+MONO_IOMAP=all mono "$runner" tests/bin/Debug/net48/Tests.dll --noheader --inprocess --result=TestResult.xml || rc=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
 r = ET.parse("TestResult.xml").getroot()

@@ -26,10 +26,18 @@ Public NotInheritable Class Program
     End Function
 
     <STAThread>
-    Public Shared Sub Main(args As String())
+    Public Shared Function Main(args As String()) As Integer
         Application.EnableVisualStyles()
         Application.SetCompatibleTextRenderingDefault(False)
-        Application.Run(CreateScreen(BuildServices(), If(args.Length > 0, args(0), Screens(0))))
-    End Sub
+        Dim screen As Form
+        Try
+            screen = CreateScreen(BuildServices(), If(args.Length > 0, args(0), Screens(0)))
+        Catch ex As ArgumentException
+            Console.Error.WriteLine(ex.Message)
+            Return 1
+        End Try
+        Application.Run(screen)
+        Return 0
+    End Function
 
 End Class

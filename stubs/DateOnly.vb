@@ -14,9 +14,5 @@ Namespace System
         Public Shared Widening Operator CType(value As DateOnly) As Date
             Return value._Value
         End Operator
-
-        Public Shared Widening Operator CType(value As DateOnly) As Date?
-            Return value._Value
-        End Operator
     End Structure
 End Namespace

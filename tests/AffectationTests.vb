@@ -178,8 +178,8 @@ Public Class AffectationTests
         ' 99, 100 and 1000 registered Holstein animals (the placed ones among them): 2, 3 and 4 digits.
         Dim added = 0
         For Each n In {94, 1, 900}
-            DbScalar("INSERT INTO manif.bovin_presente (code_evenement, code_pays, numero_national, code_race_sujet) SELECT " &
-                     _Show.IdEvenement & ", 'ZZ', g::text, 'PH' FROM generate_series(" & added + 1 & ", " & added + n & ") g")
+            DbScalar("INSERT INTO manif.bovin_presente (code_evenement, code_pays, numero_national, code_race_sujet) SELECT @p0, 'ZZ', g::text, 'PH' FROM generate_series(@p1, @p2) g",
+                     _Show.IdEvenement, added + 1, added + n)
             added += n
             Click(f, "btnRenumeroter")
             Dim zeros = New String("0"c, CStr(added + 5).Length - 1)

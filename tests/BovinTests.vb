@@ -12,8 +12,8 @@ Public Class BovinTests
 
     ''' <summary>A show dated today, with one rule: cows in lactation need a best test-day of 45 kg.</summary>
     Private Shared Function NewShow(Optional titre As String = "Foire") As Integer
-        Dim id = CInt(DbScalar("INSERT INTO manif.evenement (titre, date_manifestation, annee) VALUES ('" & titre & "', current_date, extract(year from current_date)) RETURNING id_evenement"))
-        DbScalar("INSERT INTO manif.critere_participation (code_evenement, code_race, code_categorie, lait_meilleur_controle_minimum) VALUES (" & id & ", 'TT', 'VL', 45)")
+        Dim id = CInt(DbScalar("INSERT INTO manif.evenement (titre, date_manifestation, annee) VALUES (@p0, current_date, extract(year from current_date)) RETURNING id_evenement", titre))
+        DbScalar("INSERT INTO manif.critere_participation (code_evenement, code_race, code_categorie, lait_meilleur_controle_minimum) VALUES (@p0, 'TT', 'VL', 45)", id)
         Return id
     End Function
 
@@ -156,7 +156,7 @@ Public Class BovinTests
         Dim f = OpenGest()
         Edit(f, 0)
         Click(f, "btnLeverAlerte")
-        Assert.That(DbScalar("SELECT est_levee AND utilisateur_levee = '" & Environment.UserName & "' AND date_levee IS NOT NULL FROM manif.alerte_bovin_presente"), [Is].True)
+        Assert.That(DbScalar("SELECT est_levee AND utilisateur_levee = @p0 AND date_levee IS NOT NULL FROM manif.alerte_bovin_presente", Environment.UserName), [Is].True)
         Click(f, "btnReactiverAlerte")
         Assert.That(DbScalar("SELECT est_levee OR date_levee IS NOT NULL FROM manif.alerte_bovin_presente"), [Is].False)
 
@@ -240,9 +240,9 @@ Public Class BovinTests
     Public Sub AlertsFollowTheRulesThatConcernTheAnimal()
         Dim show = NewShow()
         ' Concerns PH cows in lactation and fails (age); other breed; other lactation rank.
-        DbScalar("INSERT INTO manif.critere_participation (code_evenement, code_race, code_categorie, age_maximum) VALUES (" & show & ", 'PH', 'VL', 24)")
-        DbScalar("INSERT INTO manif.critere_participation (code_evenement, code_race, code_categorie, age_maximum) VALUES (" & show & ", 'VO', 'TT', 24)")
-        DbScalar("INSERT INTO manif.critere_participation (code_evenement, code_race, code_categorie, numero_lactation, tb_minimum) VALUES (" & show & ", 'TT', 'VL', 1, 99)")
+        DbScalar("INSERT INTO manif.critere_participation (code_evenement, code_race, code_categorie, age_maximum) VALUES (@p0, 'PH', 'VL', 24)", show)
+        DbScalar("INSERT INTO manif.critere_participation (code_evenement, code_race, code_categorie, age_maximum) VALUES (@p0, 'VO', 'TT', 24)", show)
+        DbScalar("INSERT INTO manif.critere_participation (code_evenement, code_race, code_categorie, numero_lactation, tb_minimum) VALUES (@p0, 'TT', 'VL', 1, 99)", show)
         Dim bov = Register(show, "6712340004")
         Assert.That(bov.Alertes.Select(Function(a) a.Libelle), [Is].EquivalentTo({"Critère de participation non rempli : lait meilleur contrôle < 45",
                                                                                   "Critère de participation non rempli : âge (mois) > 24"}))

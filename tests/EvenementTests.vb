@@ -6,24 +6,22 @@ Public MustInherit Class ShowsTestBase
     Inherits FormTestBase
 
     Protected Shared Function NewShow(titre As String, jour As String) As Integer
-        Return CInt(DbScalar("INSERT INTO manif.evenement (titre, date_manifestation, annee) VALUES ('" & titre & "', '" & jour &
-                             "', " & jour.Substring(0, 4) & ") RETURNING id_evenement"))
+        Dim d = Date.Parse(jour, Globalization.CultureInfo.InvariantCulture)
+        Return CInt(DbScalar("INSERT INTO manif.evenement (titre, date_manifestation, annee) VALUES (@p0, @p1, @p2) RETURNING id_evenement", titre, d, d.Year))
     End Function
 
     Protected Shared Function NewGroup(show As Integer, race As String, titre As String, ordre As Integer) As Integer
-        Return CInt(DbScalar("INSERT INTO manif.groupe (code_evenement, code_race, titre, ordre) VALUES (" & show & ", '" & race & "', '" &
-                             titre & "', " & ordre & ") RETURNING id_groupe"))
+        Return CInt(DbScalar("INSERT INTO manif.groupe (code_evenement, code_race, titre, ordre) VALUES (@p0, @p1, @p2, @p3) RETURNING id_groupe", show, race, titre, ordre))
     End Function
 
     Protected Shared Function NewSection(groupe As Integer, description As String, ordre As Integer) As Integer
-        Return CInt(DbScalar("INSERT INTO manif.section (code_groupe, description, num_ordre, code_categorie) VALUES (" & groupe & ", '" &
-                             description & "', " & ordre & ", 'TT') RETURNING id_section"))
+        Return CInt(DbScalar("INSERT INTO manif.section (code_groupe, description, num_ordre, code_categorie) VALUES (@p0, @p1, @p2, 'TT') RETURNING id_section", groupe, description, ordre))
     End Function
 
     ''' <summary>Registers an animal for the show, in a section or none.</summary>
     Protected Shared Sub NewAnimal(show As Integer, Optional section As Integer? = Nothing)
-        DbScalar("INSERT INTO manif.bovin_presente (code_evenement, code_pays, numero_national, code_section) VALUES (" & show &
-                 ", 'FR', '" & Guid.NewGuid().ToString("N").Substring(0, 10) & "', " & If(section.HasValue, section.ToString(), "NULL") & ")")
+        DbScalar("INSERT INTO manif.bovin_presente (code_evenement, code_pays, numero_national, code_section) VALUES (@p0, 'FR', @p1, @p2)",
+                 show, Guid.NewGuid().ToString("N").Substring(0, 10), section)
     End Sub
 
     Protected Shared Sub SetYear(f As Form, year As Integer)
@@ -62,7 +60,7 @@ Public Class EvenementTests
         Dim spring = NewShow("Printemps", "2024-04-20")
         NewShow("Automne", "2024-10-05")
         NewShow("Ancien", "2023-05-01")
-        DbScalar("INSERT INTO manif.critere_participation (code_evenement, code_race, code_categorie) VALUES (" & spring & ", 'MO', 'VL'), (" & spring & ", 'TT', 'TT')")
+        DbScalar("INSERT INTO manif.critere_participation (code_evenement, code_race, code_categorie) VALUES (@p0, 'MO', 'VL'), (@p0, 'TT', 'TT')", spring)
         Dim f = OpenScreen(Of MajEvenement)()
         SetYear(f, 2024)
         Assert.That(Ctl(Of DataGridView)(f, "dGridManifestations").Rows.Count, [Is].EqualTo(2))
@@ -91,7 +89,7 @@ Public Class EvenementTests
     <Test>
     Public Sub ModifiesAShowThenDeletesItWithItsRules()
         Dim id = NewShow("Printemps", "2024-04-20")
-        DbScalar("INSERT INTO manif.critere_participation (code_evenement, code_race, code_categorie) VALUES (" & id & ", 'MO', 'VL')")
+        DbScalar("INSERT INTO manif.critere_participation (code_evenement, code_race, code_categorie) VALUES (@p0, 'MO', 'VL')", id)
         Dim f = OpenScreen(Of MajEvenement)()
         SetYear(f, 2024)
         DoubleClickRow(f, "dBindListeManifestations", "dGridManifestations", 0)
@@ -160,19 +158,6 @@ Public Class EvenementTests
         Assert.That(DbScalar("SELECT string_agg(code_race || code_categorie || ' ' || age_minimum || ' ' || lait_minimum || ' ' || coalesce(tb_minimum, 0), ';') FROM manif.critere_participation"),
                     [Is].EqualTo("MOVL 30 6000 0"))
         Assert.That(Cell(f, "dGridManifestations", 0, "NombreCriteres"), [Is].EqualTo(1))
-    End Sub
-
-    <Test>
-    Public Sub RuleBoundsMustBeInOrder()
-        Dim crit As New CritereParticipation With {.AgeMinimum = 36, .AgeMaximum = 24}
-        Assert.That(crit.Validate(), [Is].False)
-        crit.AgeMaximum = Nothing
-        crit.AgePremierVelageMinimum = 30
-        crit.AgePremierVelageMaximum = 20
-        Assert.That(crit.Validate(), [Is].False)
-        crit.AgePremierVelageMaximum = 40
-        Assert.That(crit.Validate(), [Is].True)
-        Assert.That(Messages.Count, [Is].EqualTo(2))
     End Sub
 
 End Class

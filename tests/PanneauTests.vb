@@ -22,17 +22,17 @@ Public Class PanneauTests
         For Each n In {"6712340001", "6712340002", "6712340004", "6712340005", "8812340006"}
             Assert.That(BovinPresenteExtractor.ExtraireBovin(evt, New IdentifiantBovin("FR", n)).SaveToDatabase(), [Is].True)
         Next
-        DbScalar("INSERT INTO manif.groupe (code_evenement, code_race, titre, ordre) VALUES (" & show & ", 'PH', 'Holstein', 1), (" & show & ", 'VO', 'Vosgienne', 2);
+        DbScalar("INSERT INTO manif.groupe (code_evenement, code_race, titre, ordre) VALUES (@p0, 'PH', 'Holstein', 1), (@p0, 'VO', 'Vosgienne', 2);
                   INSERT INTO manif.section (code_groupe, description, num_ordre, code_categorie)
                   SELECT id_groupe, d, n, 'VL' FROM manif.groupe, (VALUES ('Vaches', 1, 'PH'), ('Jeunes', 2, 'PH'), ('Vosgiennes', 1, 'VO')) v(d, n, r) WHERE code_race = r;
                   UPDATE manif.bovin_presente b SET code_section = s.id_section, numero_ordre = v.o FROM manif.section s,
                   (VALUES ('6712340002', 'Vaches', '02'), ('6712340004', 'Vaches', '03'), ('6712340001', 'Jeunes', '01'), ('8812340006', 'Vosgiennes', '04')) v(n, d, o)
-                  WHERE b.numero_national = v.n AND s.description = v.d")
+                  WHERE b.numero_national = v.n AND s.description = v.d", show)
         Return show
     End Function
 
     Friend Shared Function IdGroupe(titre As String) As Integer
-        Return CInt(DbScalar("SELECT id_groupe FROM manif.groupe WHERE titre = '" & titre & "'"))
+        Return CInt(DbScalar("SELECT id_groupe FROM manif.groupe WHERE titre = @p0", titre))
     End Function
 
     Friend Shared Function NewFolder() As String

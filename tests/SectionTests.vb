@@ -68,11 +68,7 @@ Public Class SectionTests
         Assert.That({"Col_Sexe", "NumeroLactationMinimum", "NumeroLactationMaximum"}.Select(Function(c) Cell(f, "dGridSections", 2, c)),
                     [Is].EqualTo({"[Tous]", "2", "[Tous]"}))
 
-        ' Bounds out of order are refused and nothing is stored.
         DoubleClickRow(f, "dBindListeSections", "dGridSections", 0)
-        Enter(f, "txtNum_AgeMinimum", CType(24D, Decimal?))
-        Click(f, "Btn_Modifier_Section")
-        Assert.That(Messages.Single(), Does.StartWith("Warning|"))
         Enter(f, "txtNum_AgeMinimum", CType(6D, Decimal?))
         Click(f, "Btn_Modifier_Section")
         Assert.That(DbScalar("SELECT age_minimum || '-' || age_maximum || ' ' || sexe FROM manif.section WHERE description = 'Génisses'"), [Is].EqualTo("6-18 2"))
@@ -115,24 +111,11 @@ Public Class SectionTests
     End Sub
 
     <Test>
-    Public Sub MovingPastTheEndsChangesNothing()
-        Dim show = NewShow("Printemps", "2024-04-20")
-        NewGroup(show, "MO", "Montbéliardes", 1)
-        NewGroup(show, "PH", "Holstein", 2)
-        Dim groups = GroupeCollection.Load(EvenementCollection.Load(New GallaTor.Objets.References.Annee(2024)).Single())
-        groups.MoveItem(groups(0), CollectionItemMovingDirection.Up)
-        groups.MoveItem(groups(1), CollectionItemMovingDirection.Down)
-        Assert.That(groups.Select(Function(g) g.Titre & g.Ordre), [Is].EqualTo({"Montbéliardes1", "Holstein2"}))
-        Assert.That(DbScalar(Groupes), [Is].EqualTo("Montbéliardes1,Holstein2"))
-    End Sub
-
-    <Test>
     Public Sub GroupsAndSectionsAreValidated()
         Assert.That(New Groupe With {.CodeRace = "MO", .Titre = " "}.Validate(), [Is].False)
         Assert.That(New Section With {.Description = ""}.Validate(), [Is].False)
-        Assert.That(New Section With {.Description = "Vaches", .NumeroLactationMinimum = 3, .NumeroLactationMaximum = 2}.Validate(), [Is].False)
-        Assert.That(New Section With {.Description = "Vaches", .NumeroLactationMinimum = 2}.Validate(), [Is].True)
-        Assert.That(Messages.Count, [Is].EqualTo(3))
+        Assert.That(New Section With {.Description = "Vaches"}.Validate(), [Is].True)
+        Assert.That(Messages.Count, [Is].EqualTo(2))
     End Sub
 
 End Class

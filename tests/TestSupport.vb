@@ -67,11 +67,14 @@ Public MustInherit Class FormTestBase
         End Using
     End Sub
 
-    ''' <summary>A value read straight from the test database.</summary>
-    Protected Shared Function DbScalar(sql As String) As Object
+    ''' <summary>A value read straight from the test database; args are the parameters @p0, @p1...</summary>
+    Protected Shared Function DbScalar(sql As String, ParamArray args As Object()) As Object
         Using conn As New NpgsqlConnection(Environment.GetEnvironmentVariable("LORDAREN_CONNECTION"))
             conn.Open()
             Using cmd As New NpgsqlCommand(sql, conn)
+                For i = 0 To args.Length - 1
+                    cmd.Parameters.AddWithValue("p" & i, If(args(i), DBNull.Value))
+                Next
                 Return cmd.ExecuteScalar()
             End Using
         End Using

@@ -1,6 +1,5 @@
 ' Stand-in for the GallaTor object framework (not served by any registry here): the base of business
 ' objects, with their identity, edit state and selection.
-Imports System.Runtime.CompilerServices
 
 Namespace GallaTor.Objets.Core
 
@@ -31,14 +30,6 @@ Namespace GallaTor.Objets.Core
 
     Public Class DataStateChangedEventArgs
         Inherits EventArgs
-
-        Public Sub New(oldState As DataState, newState As DataState)
-            Me.OldState = oldState
-            Me.NewState = newState
-        End Sub
-
-        Public ReadOnly Property OldState As DataState
-        Public ReadOnly Property NewState As DataState
     End Class
 
     Public MustInherit Class ObjetBase
@@ -81,19 +72,9 @@ Namespace GallaTor.Objets.Core
 
         Protected Sub SetDataState(value As DataState)
             If _DataState = value Then Return
-            Dim old = _DataState
             _DataState = value
-            RaiseEvent DataStateChanged(Me, New DataStateChangedEventArgs(old, value))
+            RaiseEvent DataStateChanged(Me, New DataStateChangedEventArgs())
         End Sub
-
-        ''' <summary>Sets a field; a change marks a clean object modified.</summary>
-        Protected Function SetProperty(Of T)(ByRef field As T, value As T, <CallerMemberName> Optional name As String = Nothing) As Boolean
-            If Object.Equals(field, value) Then Return False
-            field = value
-            If _DataState = DataState.None Then SetDataState(DataState.Modified)
-            OnPropertyChanged(name)
-            Return True
-        End Function
 
         Protected Sub OnPropertyChanged(name As String)
             RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs(name))

@@ -8,12 +8,6 @@ Namespace GallaTor.TimeDateHelpers
         ''' <summary>The year number.</summary>
         Public ReadOnly Property Value As Integer
 
-        Public ReadOnly Property Year As Integer
-            Get
-                Return Value
-            End Get
-        End Property
-
         Public ReadOnly Property PremierJour As Date
             Get
                 Return New Date(Value, 1, 1)

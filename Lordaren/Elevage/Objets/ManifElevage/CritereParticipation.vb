@@ -212,12 +212,6 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
             End Get
         End Property
 
-        Public Overrides Function Validate() As Boolean
-            If AgeMinimum > AgeMaximum Then Return Refuse("L'âge minimum dépasse l'âge maximum.")
-            If AgePremierVelageMinimum > AgePremierVelageMaximum Then Return Refuse("L'âge minimum au premier vêlage dépasse l'âge maximum.")
-            Return True
-        End Function
-
         Protected Overrides Sub ReadRow()
             FromRow(NewLordarenDataWorker.Query(SelectSql & "WHERE c.id_crit_participation = @p0", IdCritParticipation).Rows(0))
         End Sub

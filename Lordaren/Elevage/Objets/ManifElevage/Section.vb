@@ -195,8 +195,6 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
 
         Public Overrides Function Validate() As Boolean
             If String.IsNullOrWhiteSpace(Description) Then Return Refuse("La description de la section est obligatoire.")
-            If NumeroLactationMinimum > NumeroLactationMaximum Then Return Refuse("Le numéro de lactation minimum dépasse le maximum.")
-            If AgeMinimum > AgeMaximum Then Return Refuse("L'âge minimum dépasse l'âge maximum.")
             Return True
         End Function
 

@@ -4,14 +4,12 @@ Namespace Lordaren.Elevage.Objets.References
     Public Class RefEdeDivers
         Inherits ObjetBase
 
-        Public Sub New(typeRef As String, code As String, libelle As String)
-            Me.TypeRef = typeRef
+        Public Sub New(code As String, libelle As String)
             Me.Code = code
             Me.Libelle = libelle
             SetDataState(DataState.None)
         End Sub
 
-        Public ReadOnly Property TypeRef As String
         Public ReadOnly Property Code As String
         Public ReadOnly Property Libelle As String
 
@@ -27,7 +25,7 @@ Namespace Lordaren.Elevage.Objets.References
         ''' <summary>The entries of one list, by code.</summary>
         Public Shared Function Load(typeRef As String) As RefEdeDiversCollection
             Dim rows = NewLordarenDataWorker.Query("SELECT code, libelle FROM ref.ref_ede_divers WHERE type_ref = @p0 ORDER BY code", typeRef)
-            Return New RefEdeDiversCollection(rows.Rows.Cast(Of DataRow).Select(Function(r) New RefEdeDivers(typeRef, CStr(r("code")), CStr(r("libelle")))))
+            Return New RefEdeDiversCollection(rows.Rows.Cast(Of DataRow).Select(Function(r) New RefEdeDivers(CStr(r("code")), CStr(r("libelle")))))
         End Function
 
     End Class
