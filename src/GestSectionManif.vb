@@ -512,6 +512,10 @@ Public NotInheritable Class GestSectionManif
         End If
         MajAffiche()
     End Sub
+    ' Mono raises no CurrentChanged when the list becomes empty or gets its first item; .NET does.
+    Private Sub dBindListeRaces_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles dBindListeRaces.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.Reset AndAlso dBindListeRaces.Count = 0 OrElse e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso dBindListeRaces.Count = 1 Then dBindListeRaces_CurrentChanged(sender, e)
+    End Sub
     Private Sub dBindListeSections_CurrentChanged(sender As Object, e As EventArgs) Handles dBindListeSections.CurrentChanged
         ' Any change of current section discards the section being edited. This also fires after a
         ' reorder.

@@ -134,8 +134,10 @@ Public Class EvenementTests
         Dim f = OpenScreen(Of MajEvenement)()
         SetYear(f, 2024)
         Dim grid = Ctl(Of DataGridView)(f, "dGridManifestations")
-        OnDialog(Of MajCriteres)(
-            Sub() Invoke(f, "dGridManifestations_CellClick", grid, New DataGridViewCellEventArgs(3, 0)),
+        Dim openRules = Sub() Invoke(f, "dGridManifestations_CellClick", grid, New DataGridViewCellEventArgs(3, 0))
+        ' A dialog opened and closed first: the next one edits the same rule list.
+        OnDialog(Of MajCriteres)(openRules, Sub(dlg) Pump())
+        OnDialog(Of MajCriteres)(openRules,
             Sub(dlg)
                 Click(dlg, "btnNewCritere")
                 Enter(dlg, "cmbRace", "MO")

@@ -165,8 +165,8 @@ Public Class PanneauTests
     Public Sub Job23_TickedSignsPrintedThenSavedLeaveTheList()
         Dim f = OpenWithHolstein(NewShowWithSections())
         SelectAll(f)
-        DirectCast(Ctl(Of BindingSource)(f, "dBindListeBovins").DataSource, BovinPresenteCollection).First(Function(b) b.NomBovin = "MIRABELLE").Selected = False
-        f.CompteElements()
+        ClickCell(Ctl(Of DataGridView)(f, "dGridListeBovins"), Names(f).ToList().IndexOf("MIRABELLE"), "Col_Select")
+        Assert.That(f.StatusText, [Is].EqualTo("Nb bovins : 4  -  Nb bovins sélectionnés : 3"))
         Dim jobs = PrintJobs()
         OnDialog(Of ChoosePanneauDialog)(Sub() Click(f, "Btn_Print"), Sub(dlg) Click(dlg, "Btn_OK"))
         Assert.That(PrintJobs(), [Is].EqualTo(jobs + 3))

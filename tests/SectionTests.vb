@@ -84,6 +84,25 @@ Public Class SectionTests
     End Sub
 
     <Test>
+    Public Sub AShowWithoutGroupsShowsNoSectionsThenTakesSectionsInItsFirstGroup()
+        Dim other = NewShow("Automne", "2024-10-05")
+        NewSection(NewGroup(other, "PH", "Holstein", 1), "Vaches", 1)
+        Dim show = NewShow("Printemps", "2024-04-20")
+        Dim f = OpenScreen(Of GestSectionManif)()
+        SetYear(f, 2024)
+        For Each id In {other, show}
+            Ctl(Of GallaTor.Winforms.KryptonToolkit.Controls.LabeledComboBox)(f, "cmbManifestation").SelectedValue = id
+            Pump()
+        Next
+        Assert.That(Ctl(Of DataGridView)(f, "dGridSections").Rows.Count, [Is].EqualTo(0))
+        AddGroup(f, "MO", "Montbéliardes")
+        AddSection(f, "Génisses", "GE")
+        Click(f, "Btn_Ajouter_Section")
+        Assert.That(DbScalar("SELECT g.titre || ' ' || s.description || s.num_ordre FROM manif.section s JOIN manif.groupe g ON g.id_groupe = s.code_groupe WHERE g.code_evenement = @p0", show),
+                    [Is].EqualTo("Montbéliardes Génisses1"))
+    End Sub
+
+    <Test>
     Public Sub GroupsAndSectionsWithAssignedAnimalsCannotBeDeleted()
         Dim show = NewShow("Printemps", "2024-04-20")
         Dim used = NewGroup(show, "MO", "Montbéliardes", 1)

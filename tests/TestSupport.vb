@@ -121,6 +121,15 @@ Public MustInherit Class FormTestBase
         Pump()
     End Sub
 
+    ''' <summary>Clicks a cell of a grid with the mouse, through the grid's own mouse handling.</summary>
+    Protected Shared Sub ClickCell(grid As DataGridView, row As Integer, column As String)
+        Dim r = grid.GetCellDisplayRectangle(grid.Columns(column).Index, row, False)
+        Dim args As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
+        For Each m In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            Invoke(grid, m, args)
+        Next
+    End Sub
+
     ''' <summary>Calls a private method of the form, e.g. a grid handler that the designer wires.</summary>
     Protected Shared Function Invoke(owner As Object, name As String, ParamArray args As Object()) As Object
         Dim m = owner.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)

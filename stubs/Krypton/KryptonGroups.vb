@@ -29,6 +29,13 @@ Namespace Krypton.Toolkit
         Public ReadOnly Property Panel As New KryptonGroupPanel With {.Dock = DockStyle.Fill}
         Public ReadOnly Property StateCommon As New GroupStateCommon
 
+        ''' <summary>The panel takes the group's size at once, before the designer lays out its anchored children
+        ''' (Mono would anchor them to the panel's default size until the group's layout resumes).</summary>
+        Protected Overrides Sub OnSizeChanged(e As EventArgs)
+            MyBase.OnSizeChanged(e)
+            Panel.Bounds = DisplayRectangle
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 

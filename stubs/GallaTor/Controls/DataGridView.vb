@@ -35,6 +35,27 @@ Namespace GallaTor.Winforms.KryptonToolkit.Controls
             DataSource = Nothing
             DataSource = source
         End Sub
+
+        ''' <summary>Mono sizes no AllCells column to its cells: once bound, they are sized as on .NET.</summary>
+        Protected Overrides Sub OnDataBindingComplete(e As DataGridViewBindingCompleteEventArgs)
+            MyBase.OnDataBindingComplete(e)
+            For Each col As DataGridViewColumn In Columns
+                If col.InheritedAutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells Then AutoResizeColumn(col.Index, DataGridViewAutoSizeColumnMode.AllCells)
+            Next
+        End Sub
+
+        ''' <summary>Mono ticks a check box cell on a click without making it dirty: as on .NET, the click raises
+        ''' CurrentCellDirtyStateChanged.</summary>
+        Protected Overrides Sub OnCellContentClick(e As DataGridViewCellEventArgs)
+            MyBase.OnCellContentClick(e)
+            If TypeOf CurrentCell Is DataGridViewCheckBoxCell AndAlso IsCurrentCellInEditMode Then OnCurrentCellDirtyStateChanged(EventArgs.Empty)
+        End Sub
+
+        ''' <summary>As the .NET grid, a disposed grid lets go of its data source (Mono's keeps listening to it).</summary>
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then DataSource = Nothing
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     Public Class GridStateCommon

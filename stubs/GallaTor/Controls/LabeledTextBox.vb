@@ -93,6 +93,12 @@ Namespace GallaTor.Winforms.KryptonToolkit.Controls
             End Get
         End Property
 
+        ''' <summary>Puts the focus in the text box. As on .NET, a box that has it already raises no Enter again
+        ''' (Mono's UserControl.Focus does).</summary>
+        Public Shadows Function Focus() As Boolean
+            Return _text.Focus()
+        End Function
+
         Public Sub SelectAll()
             _text.SelectAll()
         End Sub
