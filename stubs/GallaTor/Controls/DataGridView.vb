@@ -30,15 +30,13 @@ Namespace GallaTor.Winforms.KryptonToolkit.Controls
         End Function
 
         Private Sub Source_ListChanged(sender As Object, e As ListChangedEventArgs)
-            If e.ListChangedType <> ListChangedType.Reset OrElse ItemType() Is _ItemType Then Return
-            Dim source = _Source
-            DataSource = Nothing
-            DataSource = source
-        End Sub
-
-        ''' <summary>Mono sizes no AllCells column to its cells: once bound, they are sized as on .NET.</summary>
-        Protected Overrides Sub OnDataBindingComplete(e As DataGridViewBindingCompleteEventArgs)
-            MyBase.OnDataBindingComplete(e)
+            If e.ListChangedType = ListChangedType.Reset AndAlso ItemType() IsNot _ItemType Then
+                Dim source = _Source
+                DataSource = Nothing
+                DataSource = source
+            End If
+            If e.ListChangedType <> ListChangedType.Reset AndAlso e.ListChangedType <> ListChangedType.ItemAdded Then Return
+            ' Mono sizes no AllCells column to the rows it gets: they are sized to their cells, as on .NET.
             For Each col As DataGridViewColumn In Columns
                 If col.InheritedAutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells Then AutoResizeColumn(col.Index, DataGridViewAutoSizeColumnMode.AllCells)
             Next

@@ -11,16 +11,15 @@ Namespace GallaTor.Winforms.KryptonToolkit.Forms
         Private ReadOnly _status As New StatusStrip With {.Dock = DockStyle.Bottom, .Visible = False}
         Private ReadOnly _statusLabel As New ToolStripStatusLabel With {.Spring = True, .TextAlign = ContentAlignment.MiddleLeft}
         Private ReadOnly _progress As New ToolStripProgressBar With {.Visible = False}
-        Private ReadOnly _banniere As New Panel With {.Dock = DockStyle.Top, .Height = 80, .BackColor = Color.White, .Visible = False}
+        Private ReadOnly _banniere As New Panel With {.Dock = DockStyle.Top, .Height = 80, .BackColor = Color.White, .Visible = False, .Padding = New Padding(20, 32, 0, 4)}
         Private ReadOnly _banniereTitre As New Label With {.Location = New Point(10, 8), .AutoSize = True}
-        Private ReadOnly _banniereTexte As New Label With {.Location = New Point(20, 32), .Size = New Size(500, 44)}
+        Private ReadOnly _banniereTexte As New Label With {.Dock = DockStyle.Fill}
         Private ReadOnly _banniereImage As New PictureBox With {.Dock = DockStyle.Right, .Width = 80, .SizeMode = PictureBoxSizeMode.Zoom}
 
         Public Sub New(services As IServiceProvider)
             Me.Services = services
             _status.Items.AddRange(New ToolStripItem() {_statusLabel, _progress})
             _banniereTitre.Font = New Font(_banniereTitre.Font, FontStyle.Bold)
-            _banniereTexte.Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
             _banniere.Controls.AddRange(New Control() {_banniereTitre, _banniereTexte, _banniereImage})
             Controls.Add(_status)
             Controls.Add(_banniere)
