@@ -123,8 +123,8 @@ Public NotInheritable Class ImpressionPanneaux
                 RemoveHandler Pub.RecordPrinted, AddressOf Handle_RecordPrinted
                 DisconnectBaseFormEvents(Pub)
 
-                UserMessage.MessageInformation("Impression des panneaux terminée", "L'impression des panneaux est terminée." & "\n" & _
-                                        "Nombre de panneaux traités : {0}" & "\n" & _
+                UserMessage.MessageInformation("Impression des panneaux terminée", "L'impression des panneaux est terminée." & Environment.NewLine & _
+                                        "Nombre de panneaux traités : {0}" & Environment.NewLine & _
                                         "Nombre de panneaux imprimés : {1}", _
                                         Pub.NombreElementProcessed, Pub.NombreElementPrinted)
             End Using
@@ -178,9 +178,9 @@ Public NotInheritable Class ImpressionPanneaux
                 RemoveHandler Pub.RecordPrinted, AddressOf Handle_RecordPrinted
                 DisconnectBaseFormEvents(Pub)
 
-                UserMessage.MessageInformation("Enregistrement des panneaux terminée", "L'enregistrement des panneaux est terminée." & "\n" & _
-                                        "Nombre de panneaux traités : {0}" & "\n" & _
-                                        "Nombre de panneaux enregistrés : {1}" & "\n" & _
+                UserMessage.MessageInformation("Enregistrement des panneaux terminée", "L'enregistrement des panneaux est terminée." & Environment.NewLine & _
+                                        "Nombre de panneaux traités : {0}" & Environment.NewLine & _
+                                        "Nombre de panneaux enregistrés : {1}" & Environment.NewLine & _
                                         "Dossier de stockage des panneaux : {2}", _
                                         Pub.NombreElementProcessed, _
                                         Pub.NombreElementPrinted, _

@@ -92,6 +92,8 @@ Public Class AffectationTests
 
         SelectIn(f, "cmbSection", _Sections(1).IdSection)
         Assert.That(Rows(f, "dGridAffecte"), [Is].EqualTo("4"))
+        ' A lower row selected, then a shorter list: the grids show the new lists.
+        ClickCell(Ctl(Of DataGridView)(f, "dGridDispo"), 3, "colSexeLibelleCourt1")
         SelectIn(f, "cmbRace", _Toutes.CodeGroupe)
         Assert.That(Rows(f, "dGridDispo"), [Is].EqualTo("6"))
         Assert.That(Rows(f, "dGridAffecte"), [Is].EqualTo(""))

@@ -94,24 +94,36 @@ Public Class BovinTests
     <Test>
     Public Sub Job15_ModifyDeleteAndClearWithPrompt()
         Dim show = NewShow()
+        Register(show, "6712340001")
         Register(show, "6712340002")
         Register(show, "6712340004")
         Dim f = OpenGest()
-        Edit(f, 0)
+        Edit(f, 1)
         Dim nom = Ctl(Of LabeledTextBox)(f, "txtNom_Sujet")
         nom.Text = "PEPITA"
         nom.DataBindings(0).WriteValue()
         Click(f, "Btn_ModifierBovin")
         Assert.That(DbScalar("SELECT nom_bovin FROM manif.bovin_presente WHERE numero_national = '6712340002'"), [Is].EqualTo("PEPITA"))
-        Assert.That(Listed(f)(0).NomBovin, [Is].EqualTo("PEPITA"))
+        Assert.That(Listed(f)(1).NomBovin, [Is].EqualTo("PEPITA"))
 
         ' Recomputing the category on the edited copy clears its alerts; answering No drops the copy and the listed animal keeps its stored alert.
-        Edit(f, 1)
+        Edit(f, 2)
         Click(f, "btnActualiserCategorie")
         Answers.Enqueue(UserMessageResponse.No)
         Click(f, "Btn_EffacerBovin")
         Assert.That(Messages.Last(), Does.StartWith("Question|"))
-        Assert.That(Listed(f)(1).Alertes.Single().IdAlerte, [Is].Not.EqualTo(0))
+        Assert.That(Listed(f)(2).Alertes.Single().IdAlerte, [Is].Not.EqualTo(0))
+
+        ' The first row deleted, the row the grid shows as current is the one a double-click loads.
+        Dim grid = Ctl(Of DataGridView)(f, "dGridBovins")
+        Dim doubleClick = Sub(row As Integer)
+                              ClickCell(grid, row, "colNomBovin")
+                              Invoke(f, "dGridBovins_CellDoubleClick", grid, New DataGridViewCellEventArgs(grid.Columns("colNomBovin").Index, row))
+                          End Sub
+        doubleClick(0)
+        Click(f, "Btn_SupprimerBovin")
+        doubleClick(grid.CurrentCell.RowIndex)
+        Assert.That(Current(f).NomBovin, [Is].EqualTo(grid.CurrentRow.Cells("colNomBovin").Value).And.EqualTo("PEPITA"))
 
         Edit(f, 1)
         Click(f, "Btn_SupprimerBovin")

@@ -1,3 +1,4 @@
+Imports GallaTor.Winforms.KryptonToolkit.Controls
 Imports Lordaren.Elevage.Objets.ManifElevage
 Imports Lordaren.Elevage.UI
 
@@ -146,7 +147,17 @@ Public Class EvenementTests
                 Click(dlg, "btnAddCritere")
                 Click(dlg, "btnNewCritere")
                 Enter(dlg, "txtTbMinimum", CType(38.5D, Decimal?))
+                ' Typed key by key over the maximum (20000), then Ajouter: the box goes back to the value it had.
+                Dim lait = Ctl(Of TextBox)(Ctl(Of LabeledDecimalTextBox)(dlg, "txtLaitMinimum"), "_box")
+                lait.Focus()
+                For Each c In "25000"
+                    lait.SelectedText = c
+                Next
+                Ctl(Of Button)(dlg, "btnAddCritere").Focus()
+                Pump()
+                Assert.That(lait.Text, [Is].Empty)
                 Click(dlg, "btnAddCritere")
+                Assert.That(DbScalar("SELECT coalesce(lait_minimum, -1) FROM manif.critere_participation WHERE tb_minimum = 38.5"), [Is].EqualTo(-1))
                 Assert.That(Cell(dlg, "dGridCriteres", 0, "colCodeRace"), [Is].EqualTo("Montbéliarde"))
                 Assert.That(Cell(dlg, "dGridCriteres", 0, "colLibelleAgeMinimum"), [Is].EqualTo("30"))
 

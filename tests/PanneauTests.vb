@@ -161,6 +161,11 @@ Public Class PanneauTests
         Assert.That(Ctl(Of Button)(f, "Btn_Print").Enabled, [Is].False)
     End Sub
 
+    ''' <summary>The lines of the last message shown.</summary>
+    Private Function Report() As String()
+        Return Messages.Last().Split({Environment.NewLine}, StringSplitOptions.None)
+    End Function
+
     <Test>
     Public Sub Job23_TickedSignsPrintedThenSavedLeaveTheList()
         Dim f = OpenWithHolstein(NewShowWithSections())
@@ -170,7 +175,8 @@ Public Class PanneauTests
         Dim jobs = PrintJobs()
         OnDialog(Of ChoosePanneauDialog)(Sub() Click(f, "Btn_Print"), Sub(dlg) Click(dlg, "Btn_OK"))
         Assert.That(PrintJobs(), [Is].EqualTo(jobs + 3))
-        Assert.That(Messages.Last(), Does.StartWith("Information|Impression des panneaux terminée").And.Contain("traités : 3").And.Contain("imprimés : 3"))
+        Assert.That(Report(), [Is].EqualTo({"Information|Impression des panneaux terminée|L'impression des panneaux est terminée.",
+                                             "Nombre de panneaux traités : 3", "Nombre de panneaux imprimés : 3"}))
         Assert.That(Names(f), [Is].EqualTo({"MIRABELLE"}))
 
         Dim dir = NewFolder()
@@ -181,7 +187,7 @@ Public Class PanneauTests
                                              Click(dlg, "Btn_OK")
                                          End Sub)
         Assert.That(Directory.GetFiles(dir).Select(Function(x) Path.GetFileName(x)), [Is].EqualTo({"03 MIRABELLE FR 6712340004.docx"}))
-        Assert.That(Messages.Last(), Does.Contain("enregistrés : 1").And.Contain(dir))
+        Assert.That(Report().Skip(1), [Is].EqualTo({"Nombre de panneaux traités : 1", "Nombre de panneaux enregistrés : 1", "Dossier de stockage des panneaux : " & dir}))
         Assert.That(Names(f), [Is].Empty)
     End Sub
 

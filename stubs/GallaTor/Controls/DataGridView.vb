@@ -22,6 +22,7 @@ Namespace GallaTor.Winforms.KryptonToolkit.Controls
             _Source = TryCast(DataSource, BindingSource)
             _ItemType = ItemType()
             If _Source IsNot Nothing Then AddHandler _Source.ListChanged, AddressOf Source_ListChanged
+            ListenToManager()
             MyBase.OnDataSourceChanged(e)
         End Sub
 
@@ -47,6 +48,35 @@ Namespace GallaTor.Winforms.KryptonToolkit.Controls
         Protected Overrides Sub OnCellContentClick(e As DataGridViewCellEventArgs)
             MyBase.OnCellContentClick(e)
             If TypeOf CurrentCell Is DataGridViewCheckBoxCell AndAlso IsCurrentCellInEditMode Then OnCurrentCellDirtyStateChanged(EventArgs.Empty)
+        End Sub
+
+        Private _Manager As CurrencyManager
+
+        ''' <summary>Follows the metadata changes of the list the grid shows (see Manager_MetaDataChanged).</summary>
+        Private Sub ListenToManager()
+            If _Manager IsNot Nothing Then RemoveHandler _Manager.MetaDataChanged, AddressOf Manager_MetaDataChanged
+            _Manager = If(DataSource Is Nothing OrElse BindingContext Is Nothing, Nothing, TryCast(BindingContext(DataSource, DataMember), CurrencyManager))
+            If _Manager IsNot Nothing Then AddHandler _Manager.MetaDataChanged, AddressOf Manager_MetaDataChanged
+        End Sub
+
+        Protected Overrides Sub OnBindingContextChanged(e As EventArgs)
+            ListenToManager()
+            MyBase.OnBindingContextChanged(e)
+        End Sub
+
+        ''' <summary>When a list is replaced, Mono's CurrencyManager tells of its metadata before it brings its position
+        ''' into the new list, and the grid, rebuilding its rows then, fails on a position past their end. Refreshed
+        ''' first, the manager brings the position to the last item, as .NET does.</summary>
+        Private Sub Manager_MetaDataChanged(sender As Object, e As EventArgs)
+            If _Manager.Position >= _Manager.Count Then _Manager.Refresh()
+        End Sub
+
+        ''' <summary>Before it removes the current row, Mono's grid moves the list position to the next item, which
+        ''' then stands one past the row shown as current; as on .NET, the position follows the current row.</summary>
+        Protected Overrides Sub OnRowsRemoved(e As DataGridViewRowsRemovedEventArgs)
+            MyBase.OnRowsRemoved(e)
+            Dim cm = _Manager
+            If cm IsNot Nothing AndAlso CurrentCell IsNot Nothing AndAlso cm.Position < cm.Count AndAlso CurrentCell.RowIndex < cm.Count Then cm.Position = CurrentCell.RowIndex
         End Sub
 
         ''' <summary>As the .NET grid, a disposed grid lets go of its data source (Mono's keeps listening to it).</summary>

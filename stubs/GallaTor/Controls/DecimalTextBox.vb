@@ -4,12 +4,14 @@ Imports System.Globalization
 
 Namespace GallaTor.Winforms.KryptonToolkit.Controls
     ''' <summary>Text box holding a nullable Decimal: empty text is Nothing; a text out of range, or with more
-    ''' decimals than MaximumDecimales, is shown in the error colours and leaves Value unchanged.</summary>
+    ''' decimals than MaximumDecimales, is shown in the error colours and leaves Value unchanged until the box is left,
+    ''' when the box goes back to the value it held before that text was typed.</summary>
     Public Class DecimalTextBox
         Inherits TextBox
         Implements ISupportInitialize
 
         Private _value As Decimal?
+        Private _before As Decimal?
         Private _showing As Boolean
         Private _valid As Boolean = True
         Private _contentBackColor, _textColor As Color
@@ -103,6 +105,16 @@ Namespace GallaTor.Winforms.KryptonToolkit.Controls
                 ShowColors()
             End If
             MyBase.OnTextChanged(e)
+        End Sub
+
+        Protected Overrides Sub OnEnter(e As EventArgs)
+            _before = _value
+            MyBase.OnEnter(e)
+        End Sub
+
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            If Not _valid Then Value = _before
+            MyBase.OnLeave(e)
         End Sub
 
         Private Function TryParse(s As String, ByRef v As Decimal?) As Boolean
