@@ -174,13 +174,7 @@ Public Class BovinTests
 
         OnDialog(Of MajAlerte)(Sub() Click(f, "btnDetailAlerte"),
             Sub(dlg)
-                ' Typed key by key: each key replaces the selection.
-                Dim box = Ctl(Of TextBox)(Ctl(Of LabeledTextBox)(dlg, "txtCommentaire"), "_text")
-                box.Focus()
-                For Each c In "vu avec l'éleveur"
-                    box.SelectedText = c
-                    Pump()
-                Next
+                TypeKeys(Ctl(Of TextBox)(Ctl(Of LabeledTextBox)(dlg, "txtCommentaire"), "_text"), "vu avec l'éleveur")
                 Click(dlg, "btnValider")
             End Sub)
         Assert.That(DbScalar("SELECT commentaire FROM manif.alerte_bovin_presente"), [Is].EqualTo("vu avec l'éleveur"))

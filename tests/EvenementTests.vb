@@ -149,10 +149,7 @@ Public Class EvenementTests
                 Enter(dlg, "txtTbMinimum", CType(38.5D, Decimal?))
                 ' Typed key by key over the maximum (20000), then Ajouter: the box goes back to the value it had.
                 Dim lait = Ctl(Of TextBox)(Ctl(Of LabeledDecimalTextBox)(dlg, "txtLaitMinimum"), "_box")
-                lait.Focus()
-                For Each c In "25000"
-                    lait.SelectedText = c
-                Next
+                TypeKeys(lait, "25000")
                 Ctl(Of Button)(dlg, "btnAddCritere").Focus()
                 Pump()
                 Assert.That(lait.Text, [Is].Empty)

@@ -121,6 +121,15 @@ Public MustInherit Class FormTestBase
         Pump()
     End Sub
 
+    ''' <summary>Focuses a text box and types text into it key by key: each key replaces the selection.</summary>
+    Protected Shared Sub TypeKeys(box As TextBox, text As String)
+        box.Focus()
+        For Each c In text
+            box.SelectedText = c
+            Pump()
+        Next
+    End Sub
+
     ''' <summary>Clicks a cell of a grid with the mouse, through the grid's own mouse handling.</summary>
     Protected Shared Sub ClickCell(grid As DataGridView, row As Integer, column As String)
         Dim r = grid.GetCellDisplayRectangle(grid.Columns(column).Index, row, False)
