@@ -89,11 +89,11 @@ Public NotInheritable Class AffectationSection
             initRacId = race.IdGroupe
             initSecId = _InitSection.IdSection
 
-            'Par contre, lance le chargement de l'ensemble des combos, à reculons !
-            ctlAnnee.Annee = evt.Annee.ToRenewedAnnee()
-
             'Repositionne le flag comme si on avait fait une sélection à la main
             _IsLoading = True
+
+            'Par contre, lance le chargement de l'ensemble des combos, à reculons !
+            ctlAnnee.Annee = evt.Annee.ToRenewedAnnee()
 
             'Lance le chargement de la manifestation, puis les races, sections, et bovins
             Me.LoadComboManifestation(ctlAnnee.Annee.ToOldAnnee(), initEvtId)
@@ -807,7 +807,7 @@ MyExiting:
 
         Dim eve As Evenement = cmbManifestation.GiveSelectedModel(Of Evenement)
         If eve Is Nothing Then
-            cmbManifestation.Clear()
+            cmbRace.Clear()
             ' Setting the binding source to the type leaves the bound date control empty
             ' instead of showing the last event.
             dBindManifestation.DataSource = GetType(Evenement)
@@ -830,7 +830,7 @@ MyExiting:
 
         Dim race As Groupe = cmbRace.GiveSelectedModel(Of Groupe)
         If race Is Nothing Then
-            cmbRace.Clear()
+            cmbSection.Clear()
             dBindRace.DataSource = GetType(Groupe)
         Else
             'Remplir la Section avec le nouveau groupe, et charger la liste des bovins correspondant à l'âge et au sexe de la section
@@ -865,8 +865,8 @@ MyExiting:
 #Region "Coloriage des grilles"
     Private Sub dGrids_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs) Handles dGridAffecte.CellFormatting, dGridDispo.CellFormatting
         Dim sect As Section = cmbSection.GiveSelectedModel(Of Section)
-        ' With no section selected nothing is checked, so no cell is coloured.
-        If sect Is Nothing Then
+        ' With no section selected nothing is checked, so no cell is coloured, nor a header cell (row -1).
+        If sect Is Nothing OrElse e.RowIndex < 0 Then
             Return
         End If
 

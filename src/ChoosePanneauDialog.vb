@@ -100,9 +100,7 @@ Public NotInheritable Class ChoosePanneauDialog
       ' txtFolder is read-only, so this dialog is the only way to fill it.
       VFolderDialog.RootFolder = Environment.SpecialFolder.Desktop
 
-      VFolderDialog.ShowDialog(Me)
-
-      txtFolder.Text = VFolderDialog.SelectedPath
+      If VFolderDialog.ShowDialog(Me) = DialogResult.OK Then txtFolder.Text = VFolderDialog.SelectedPath
     End Using
     Exit Sub
 

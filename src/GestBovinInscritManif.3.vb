@@ -122,8 +122,8 @@ Partial Public NotInheritable Class GestBovinInscritManif
 			If intIndex <> -1 Then
 				If bov.SaveToDatabase() Then
 					bov.Reload()
+					_ColBovin(intIndex) = bov
 				End If
-				_ColBovin(intIndex) = bov
 				ResetMajBovin()
 			End If
 		End If

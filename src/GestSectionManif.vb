@@ -445,7 +445,7 @@ Public NotInheritable Class GestSectionManif
             ' pending addition is not saved. If validation fails, the dialog still opens.
             If _ModeMajSection = ModeMajObjet.Modification Then
                 ModifierSection()
-
+                sec = TryCast(dBindListeSections.Current, Section)
             End If
             ' Instancier la fen�tre d'affectation des bovins pour cette section
             Using fen = Services.GetRequiredService(Of AffectationSection)

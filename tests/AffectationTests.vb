@@ -89,6 +89,8 @@ Public Class AffectationTests
         ' The male in Génisses: age fits, category and sex don't (the assigned grid has the N° column first).
         Assert.That({2, 3, 4}.Select(Function(c) Red(f, "dGridAffecte", 0, c)), [Is].EqualTo({False, True, True}))
         Assert.That({1, 2, 3}.Select(Function(c) Red(f, "dGridDispo", 3, c)), [Is].EqualTo({True, True, False}))
+        ' Header cells are formatted with row -1.
+        Assert.That(Red(f, "dGridAffecte", -1, 2), [Is].False)
 
         SelectIn(f, "cmbSection", _Sections(1).IdSection)
         Assert.That(Rows(f, "dGridAffecte"), [Is].EqualTo("4"))
@@ -97,6 +99,10 @@ Public Class AffectationTests
         SelectIn(f, "cmbRace", _Toutes.CodeGroupe)
         Assert.That(Rows(f, "dGridDispo"), [Is].EqualTo("6"))
         Assert.That(Rows(f, "dGridAffecte"), [Is].EqualTo(""))
+        ' A year without shows empties the lists below it.
+        SetYear(f, 2024)
+        Assert.That({"cmbRace", "cmbSection"}.Select(Function(c) Ctl(Of LabeledComboBox)(f, c).Count), [Is].EqualTo({0, 0}))
+        Assert.That(Rows(f, "dGridDispo"), [Is].EqualTo(""))
     End Sub
 
     <Test>
