@@ -380,7 +380,7 @@ Public NotInheritable Class AffectationSection
                             Me.ProgressBarSetValue(count)
 
                             If bov.EstValideSection(sec) Then
-                                bov.IntegerSection(sec)
+                                bov.IntegrerSection(sec)
                                 If Not bov.SaveToDatabase() Then
                                     GoTo MyExceptionHandler
                                 End If
@@ -589,7 +589,7 @@ MyExiting:
             Return
         End If
 
-        bov.IntegerSection(sec)
+        bov.IntegrerSection(sec)
         ' On a failed save the animal is reloaded from the database and both lists stay
         ' unchanged.
         If Not bov.SaveToDatabase() Then
@@ -740,7 +740,7 @@ MyExiting:
         For Each bov In Me._ColDispo
             ' There is no eligibility check here: every available animal goes to the section,
             ' and any mismatch then shows as red cells.
-            bov.IntegerSection(sec)
+            bov.IntegrerSection(sec)
             ' Save failures are ignored. The reload below makes the grids show only what was
             ' actually stored.
             bov.SaveToDatabase()

@@ -81,7 +81,7 @@ Public NotInheritable Class ChoosePanneauDialog
     'Initialisation des panneaux
     Dim VListPanneau = New IntegerComboItemCollection
 
-    Dim _Panneaux = PanneauxtManifElevageCollection.NewInstance(Services)
+    Dim _Panneaux = PanneauxManifElevageCollection.NewInstance(Services)
 
     ' Sorted by title for display. The model object itself is kept as the item so its type can
     ' be returned on OK.

@@ -54,7 +54,7 @@ Public Class AffectationTests
 
     ''' <summary>Places an animal by object, with a catalogue number.</summary>
     Private Sub Place(bovin As Char, section As Section, Optional numero As String = Nothing)
-        _Bovins(bovin).IntegerSection(section)
+        _Bovins(bovin).IntegrerSection(section)
         _Bovins(bovin).NumeroOrdre = numero
         Assert.That(_Bovins(bovin).SaveToDatabase())
     End Sub

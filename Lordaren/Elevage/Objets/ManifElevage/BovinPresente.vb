@@ -498,7 +498,7 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
         End Property
 
         ''' <summary>Assigns the animal to the section.</summary>
-        Public Sub IntegerSection(sec As Section)
+        Public Sub IntegrerSection(sec As Section)
             Affecte("code_section", sec.IdSection, NameOf(CodeSection))
             Affecte("libelle_section", sec.Description, NameOf(LibelleSection))
         End Sub
