@@ -4,7 +4,7 @@ Imports Lordaren.Elevage.Objets.ManifElevage
 Imports Lordaren.Elevage.UI
 Imports Lordaren.InterServices.Objets
 
-''' <summary>Jobs 8-12: placing a show's registered animals in the sections of their group (AffectationSection).</summary>
+''' <summary>Placing a show's registered animals in the sections of their group (AffectationSection).</summary>
 Public Class AffectationTests
     Inherits ShowsTestBase
 

@@ -6,7 +6,7 @@ Imports Lordaren.Elevage.Winforms.KryptonToolkit.Controls.Arsoe
 Imports Lordaren.InterServices.Objets
 Imports Lordaren.Winforms.KryptonToolkit.Controls
 
-''' <summary>Jobs 13-20: registered animals of a show (GestBovinInscritManif, MajAlerte) and the animal data they come from.</summary>
+''' <summary>Registered animals of a show (GestBovinInscritManif, MajAlerte) and the animal data they come from.</summary>
 Public Class BovinTests
     Inherits FormTestBase
 
@@ -26,8 +26,7 @@ Public Class BovinTests
     End Function
 
     Private Function OpenGest() As GestBovinInscritManif
-        Dim f = OpenScreen(Of GestBovinInscritManif)()
-        Return f
+        Return OpenScreen(Of GestBovinInscritManif)()
     End Function
 
     Private Shared Function Current(f As Form) As BovinPresente
@@ -50,7 +49,7 @@ Public Class BovinTests
     End Sub
 
     <Test>
-    Public Sub Job13_ShowListsItsAnimalsWithCounts()
+    Public Sub ShowListsItsAnimalsWithCounts()
         Dim first = NewShow("A")
         Dim second = NewShow("B")
         Register(first, "6712340001")
@@ -67,8 +66,8 @@ Public Class BovinTests
     End Sub
 
     <Test>
-    Public Sub Job14_AddByNumberFillsFromAnimalDataAndRefusesTwin()
-        Dim show = NewShow()
+    Public Sub AddByNumberFillsFromAnimalDataAndRefusesTwin()
+        NewShow()
         Dim f = OpenGest()
         AddNumber(f, "6712340004")
         Dim bov = Current(f)
@@ -92,7 +91,7 @@ Public Class BovinTests
     End Sub
 
     <Test>
-    Public Sub Job15_ModifyDeleteAndClearWithPrompt()
+    Public Sub ModifyDeleteAndClearWithPrompt()
         Dim show = NewShow()
         Register(show, "6712340001")
         Register(show, "6712340002")
@@ -133,7 +132,7 @@ Public Class BovinTests
     End Sub
 
     <Test>
-    Public Sub Job16_RefreshIdentityCategoryMilkAndHolderAddress()
+    Public Sub RefreshIdentityCategoryMilkAndHolderAddress()
         Dim show = NewShow()
         Register(show, "6712340004")
         DbScalar("UPDATE arsoe.bov SET nom = 'MIRABELLE II' WHERE numero_national = '6712340004'")
@@ -162,7 +161,7 @@ Public Class BovinTests
     End Sub
 
     <Test>
-    Public Sub Job17_LiftReactivateAndEditAlert()
+    Public Sub LiftReactivateAndEditAlert()
         Dim show = NewShow()
         Register(show, "6712340004")
         Dim f = OpenGest()
@@ -191,7 +190,7 @@ Public Class BovinTests
     End Sub
 
     <Test>
-    Public Sub Job18_BatchRefreshReportsModifiedAndUnchanged()
+    Public Sub BatchRefreshReportsModifiedAndUnchanged()
         Dim show = NewShow()
         Register(show, "6712340002")
         Register(show, "6712340004")
@@ -206,7 +205,7 @@ Public Class BovinTests
     End Sub
 
     <Test>
-    Public Sub Job19_LastLoadDatesOfTheAnimalData()
+    Public Sub LastLoadDatesOfTheAnimalData()
         Dim f = OpenGest()
         Click(f, "btnDernMajIC")
         Dim text = Messages.Last()
@@ -217,7 +216,7 @@ Public Class BovinTests
     End Sub
 
     <Test>
-    Public Sub Job20_SelectAllAndNone()
+    Public Sub SelectAllAndNone()
         Dim show = NewShow()
         Register(show, "6712340001")
         Register(show, "6712340002")
@@ -232,7 +231,7 @@ Public Class BovinTests
 
     <Test>
     Public Sub ExtractionGivesCategoryMilkFiguresAndHolder()
-        Dim show = NewShow()
+        NewShow()
         Dim evt = EvenementCollection.Load(New GallaTor.Objets.References.Annee(Date.Today.Year)).Single()
         Dim summary = Function(numero As String)
                          Dim b = BovinPresenteExtractor.ExtraireBovin(evt, New IdentifiantBovin("FR", numero))

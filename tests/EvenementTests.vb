@@ -1,6 +1,5 @@
 Imports GallaTor.Winforms.KryptonToolkit.Controls
 Imports Lordaren.Elevage.Objets.ManifElevage
-Imports Lordaren.Elevage.UI
 
 ''' <summary>Set-up and input helpers of the show, group and section tests.</summary>
 Public MustInherit Class ShowsTestBase
@@ -26,7 +25,7 @@ Public MustInherit Class ShowsTestBase
     End Sub
 
     Protected Shared Sub SetYear(f As Form, year As Integer)
-        Ctl(Of GallaTor.Winforms.KryptonToolkit.Controls.AnneeSelector)(f, "ctlAnnee").Annee = New GallaTor.TimeDateHelpers.Annee(New Date(year, 1, 1))
+        Ctl(Of AnneeSelector)(f, "ctlAnnee").Annee = New GallaTor.TimeDateHelpers.Annee(New Date(year, 1, 1))
         Pump()
     End Sub
 
@@ -52,7 +51,7 @@ Public MustInherit Class ShowsTestBase
 
 End Class
 
-''' <summary>Jobs 2-5: shows of a year and their participation rules (MajEvenement, MajCriteres).</summary>
+''' <summary>Shows of a year and their participation rules (MajEvenement, MajCriteres).</summary>
 Public Class EvenementTests
     Inherits ShowsTestBase
 
@@ -75,7 +74,7 @@ Public Class EvenementTests
         Dim f = OpenScreen(Of MajEvenement)()
         SetYear(f, 2024)
         Click(f, "btnNewManif")
-        Enter(f, "txtDtManifestation", CType(#2024-06-15#, Date?))
+        Enter(f, "txtDtManifestation", #2024-06-15#)
         Click(f, "btnAddManif")
         Assert.That(Messages.Single(), Does.StartWith("Warning|"))
         Assert.That(DbScalar("SELECT count(*) FROM manif.evenement"), [Is].EqualTo(0))
@@ -95,7 +94,7 @@ Public Class EvenementTests
         SetYear(f, 2024)
         DoubleClickRow(f, "dBindListeManifestations", "dGridManifestations", 0)
         Enter(f, "txtNomManifestation", "Printemps régional")
-        Enter(f, "txtDtManifestation", CType(#2024-04-27#, Date?))
+        Enter(f, "txtDtManifestation", #2024-04-27#)
         Click(f, "btnModifManif")
         Assert.That(DbScalar("SELECT titre || ' ' || date_manifestation || ' ' || user_maj FROM manif.evenement"),
                     [Is].EqualTo("Printemps régional 2024-04-27 " & Environment.UserName))
@@ -143,10 +142,10 @@ Public Class EvenementTests
                 Click(dlg, "btnNewCritere")
                 Enter(dlg, "cmbRace", "MO")
                 Enter(dlg, "cmbCategorie", "VL")
-                Enter(dlg, "txtAgeMinimum", CType(30D, Decimal?))
+                Enter(dlg, "txtAgeMinimum", 30D)
                 Click(dlg, "btnAddCritere")
                 Click(dlg, "btnNewCritere")
-                Enter(dlg, "txtTbMinimum", CType(38.5D, Decimal?))
+                Enter(dlg, "txtTbMinimum", 38.5D)
                 ' Typed key by key over the maximum (20000), then Ajouter: the box goes back to the value it had.
                 Dim lait = Ctl(Of TextBox)(Ctl(Of LabeledDecimalTextBox)(dlg, "txtLaitMinimum"), "_box")
                 TypeKeys(lait, "25000")
@@ -159,7 +158,7 @@ Public Class EvenementTests
                 Assert.That(Cell(dlg, "dGridCriteres", 0, "colLibelleAgeMinimum"), [Is].EqualTo("30"))
 
                 DoubleClickRow(dlg, "dBindListeCriteres", "dGridCriteres", 0)
-                Enter(dlg, "txtLaitMinimum", CType(6000D, Decimal?))
+                Enter(dlg, "txtLaitMinimum", 6000D)
                 Click(dlg, "btnModifCritere")
                 DoubleClickRow(dlg, "dBindListeCriteres", "dGridCriteres", 1)
                 Click(dlg, "btnSupprCritere")

@@ -4,7 +4,7 @@ Imports GallaTor.Winforms.KryptonToolkit.Controls
 Imports S = DocumentFormat.OpenXml.Spreadsheet
 Imports W = DocumentFormat.OpenXml.Wordprocessing
 
-''' <summary>Job 24: the catalogue of a group exported from GestExtractions to Word, Excel and CSV.</summary>
+''' <summary>The catalogue of a group exported from GestExtractions to Word, Excel and CSV.</summary>
 Public Class ExtractionTests
     Inherits FormTestBase
 
@@ -59,7 +59,7 @@ Public Class ExtractionTests
     End Function
 
     <Test>
-    Public Sub Job24_GroupCatalogueToWordExcelAndCsv()
+    Public Sub GroupCatalogueToWordExcelAndCsv()
         Dim f = OpenOn("Holstein")
         Dim dir = PanneauTests.NewFolder()
 

@@ -8,7 +8,7 @@ Imports Lordaren.Elevage.Winforms.KryptonToolkit.Controls.Arsoe
 Imports Lordaren.InterServices.Objets
 Imports W = DocumentFormat.OpenXml.Wordprocessing
 
-''' <summary>Jobs 21-23: animal signs printed on the sign printer (CUPS queue Panneaux) or saved as Word files.</summary>
+''' <summary>Animal signs printed on the sign printer (CUPS queue Panneaux) or saved as Word files.</summary>
 Public Class PanneauTests
     Inherits FormTestBase
 
@@ -96,7 +96,7 @@ Public Class PanneauTests
     End Sub
 
     <Test>
-    Public Sub Job21_CurrentAnimalSignPrintedThenSavedAsWord()
+    Public Sub CurrentAnimalSignPrintedThenSavedAsWord()
         Dim show = NewShowWithSections()
         Dim f = OpenScreen(Of GestBovinInscritManif)()
         Ctl(Of LabeledComboBox)(f, "cmbManifestation").SelectedValue = show
@@ -126,7 +126,7 @@ Public Class PanneauTests
     End Sub
 
     <Test>
-    Public Sub Job22_ListBuiltByNumberAndBySectionWithoutDuplicates()
+    Public Sub ListBuiltByNumberAndBySectionWithoutDuplicates()
         Dim show = NewShowWithSections()
         Dim f = OpenScreen(Of ImpressionPanneaux)()
         Ctl(Of LabeledComboBox)(f, "cmbEvenement").SelectedValue = show
@@ -167,7 +167,7 @@ Public Class PanneauTests
     End Function
 
     <Test>
-    Public Sub Job23_TickedSignsPrintedThenSavedLeaveTheList()
+    Public Sub TickedSignsPrintedThenSavedLeaveTheList()
         Dim f = OpenWithHolstein(NewShowWithSections())
         SelectAll(f)
         ClickCell(Ctl(Of DataGridView)(f, "dGridListeBovins"), Names(f).ToList().IndexOf("MIRABELLE"), "Col_Select")

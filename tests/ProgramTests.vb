@@ -1,12 +1,12 @@
 Imports GallaTor.Winforms.KryptonToolkit.Controls
 Imports Lordaren.Elevage.Objets.ManifElevage
 
-''' <summary>Job 1: the program starts on the screen named on the command line, its lists filled from the database.</summary>
+''' <summary>The program starts on the screen named on the command line, its lists filled from the database.</summary>
 Public Class ProgramTests
     Inherits FormTestBase
 
     <Test>
-    Public Sub Job1_EachScreenOpensByItsNameWithTheYearsShowsFromTheDatabase()
+    Public Sub EachScreenOpensByItsNameWithTheYearsShowsFromTheDatabase()
         Dim evt As New Evenement With {.Titre = "Comice", .DateManifestation = Date.Today, .Annee = New GallaTor.Objets.References.Annee(Date.Today.Year)}
         Assert.That(evt.SaveToDatabase(), [Is].True)
         For Each screen In {"gestbovininscritmanif", "GestSectionManif", "AffectationSection", "ImpressionPanneaux", "GestExtractions"}

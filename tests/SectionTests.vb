@@ -2,7 +2,7 @@ Imports GallaTor.Objets.Core
 Imports Lordaren.Elevage.Objets.ManifElevage
 Imports Lordaren.Elevage.UI
 
-''' <summary>Jobs 6-7: breed groups of a show and their sections (GestSectionManif).</summary>
+''' <summary>Breed groups of a show and their sections (GestSectionManif).</summary>
 Public Class SectionTests
     Inherits ShowsTestBase
 
@@ -54,13 +54,13 @@ Public Class SectionTests
         SetYear(f, 2024)
         AddSection(f, "Génisses", "GE")
         Enter(f, "cmbSexe", Sexe.Femelle)
-        Enter(f, "txtNum_AgeMinimum", CType(12D, Decimal?))
-        Enter(f, "txtNum_AgeMaximum", CType(18D, Decimal?))
+        Enter(f, "txtNum_AgeMinimum", 12D)
+        Enter(f, "txtNum_AgeMaximum", 18D)
         Click(f, "Btn_Ajouter_Section")
         AddSection(f, "Primipares", "GL")
         Click(f, "Btn_Ajouter_Section")
         AddSection(f, "Vaches", "VL")
-        Enter(f, "txtNum_LactationMin", CType(2D, Decimal?))
+        Enter(f, "txtNum_LactationMin", 2D)
         Click(f, "Btn_Ajouter_Section")
         Assert.That(DbScalar(Sections), [Is].EqualTo("Génisses1,Primipares2,Vaches3"))
         Assert.That({"col_CatTouteLettres", "Col_Sexe", "colAgeMinimum", "colAgeMaximum", "NumeroLactationMinimum"}.Select(Function(c) Cell(f, "dGridSections", 0, c)),
@@ -69,7 +69,7 @@ Public Class SectionTests
                     [Is].EqualTo({"[Tous]", "2", "[Tous]"}))
 
         DoubleClickRow(f, "dBindListeSections", "dGridSections", 0)
-        Enter(f, "txtNum_AgeMinimum", CType(6D, Decimal?))
+        Enter(f, "txtNum_AgeMinimum", 6D)
         Click(f, "Btn_Modifier_Section")
         Assert.That(DbScalar("SELECT age_minimum || '-' || age_maximum || ' ' || sexe FROM manif.section WHERE description = 'Génisses'"), [Is].EqualTo("6-18 2"))
 
