@@ -1,5 +1,3 @@
-Imports Lordaren.Core.Data
-
 Namespace Lordaren.Data
 
     ''' <summary>The worker on the livestock database.</summary>

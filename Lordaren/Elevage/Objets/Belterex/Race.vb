@@ -31,8 +31,8 @@ Namespace Lordaren.Elevage.Objets.Belterex
 
         ''' <summary>The breeds by label; withAll puts ToutesRaces first.</summary>
         Public Shared Function Load(Optional withAll As Boolean = False) As RaceCollection
-            Dim rows = NewLordarenDataWorker.Query("SELECT code_race, libelle_detaille FROM ref.race WHERE code_race <> @p0 ORDER BY libelle_detaille", Race.ToutesRaces.CodeRace)
-            Dim races = rows.Rows.Cast(Of DataRow).Select(Function(r) New Race(CStr(r("code_race")), CStr(r("libelle_detaille"))))
+            Dim rows = NewLordarenDataWorker.Query("SELECT code_race, libelle_detaille FROM ref.race WHERE code_race <> @p0 ORDER BY libelle_detaille", Race.ToutesRaces.CodeRace).Rows
+            Dim races = rows.Cast(Of DataRow).Select(Function(r) New Race(CStr(r("code_race")), CStr(r("libelle_detaille"))))
             Return New RaceCollection(If(withAll, {Race.ToutesRaces}.Concat(races), races))
         End Function
 

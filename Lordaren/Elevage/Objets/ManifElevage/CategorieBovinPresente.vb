@@ -27,8 +27,8 @@ Namespace Lordaren.Elevage.Objets.ManifElevage
 
         ''' <summary>The categories in their order; withAll puts ToutesCategories first.</summary>
         Public Shared Function Load(Optional withAll As Boolean = False) As CategorieBovinPresenteCollection
-            Dim rows = NewLordarenDataWorker.Query("SELECT code, libelle FROM ref.categorie_bovin_presente WHERE code <> @p0 ORDER BY ordre", CategorieBovinPresente.ToutesCategories.Code)
-            Dim cats = rows.Rows.Cast(Of DataRow).Select(Function(r) New CategorieBovinPresente(CStr(r("code")), CStr(r("libelle"))))
+            Dim rows = NewLordarenDataWorker.Query("SELECT code, libelle FROM ref.categorie_bovin_presente WHERE code <> @p0 ORDER BY ordre", CategorieBovinPresente.ToutesCategories.Code).Rows
+            Dim cats = rows.Cast(Of DataRow).Select(Function(r) New CategorieBovinPresente(CStr(r("code")), CStr(r("libelle"))))
             Return New CategorieBovinPresenteCollection(If(withAll, {CategorieBovinPresente.ToutesCategories}.Concat(cats), cats))
         End Function
 

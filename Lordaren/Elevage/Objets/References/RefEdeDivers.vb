@@ -24,8 +24,8 @@ Namespace Lordaren.Elevage.Objets.References
 
         ''' <summary>The entries of one list, by code.</summary>
         Public Shared Function Load(typeRef As String) As RefEdeDiversCollection
-            Dim rows = NewLordarenDataWorker.Query("SELECT code, libelle FROM ref.ref_ede_divers WHERE type_ref = @p0 ORDER BY code", typeRef)
-            Return New RefEdeDiversCollection(rows.Rows.Cast(Of DataRow).Select(Function(r) New RefEdeDivers(CStr(r("code")), CStr(r("libelle")))))
+            Dim rows = NewLordarenDataWorker.Query("SELECT code, libelle FROM ref.ref_ede_divers WHERE type_ref = @p0 ORDER BY code", typeRef).Rows
+            Return New RefEdeDiversCollection(rows.Cast(Of DataRow).Select(Function(r) New RefEdeDivers(CStr(r("code")), CStr(r("libelle")))))
         End Function
 
     End Class
