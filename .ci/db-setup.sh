@@ -12,5 +12,5 @@ su postgres -c "psql -q -tc \"SELECT 1 FROM pg_roles WHERE rolname='lordaren'\""
 su postgres -c "dropdb --if-exists $db" && su postgres -c "createdb -O lordaren $db"
 export PGPASSWORD=lordaren
 psql -q -v ON_ERROR_STOP=1 -h localhost -U lordaren -d "$db" -f Lordaren/Database/schema.sql
-[ -f stubs/arsoe-sample.sql ] && psql -q -v ON_ERROR_STOP=1 -h localhost -U lordaren -d "$db" -f stubs/arsoe-sample.sql
+psql -q -v ON_ERROR_STOP=1 -h localhost -U lordaren -d "$db" -f stubs/arsoe-sample.sql
 echo "database $db ready"

@@ -11,7 +11,7 @@ if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:99
   sleep 1
 fi
-[ -x stubs/printer-queue.sh ] && stubs/printer-queue.sh
+stubs/printer-queue.sh
 dotnet build LordarenElevage.sln -nologo -v:q
 runner=$(ls -d ~/.nuget/packages/nunit.consolerunner/3.16.3/tools/nunit3-console.exe)
 rc=0

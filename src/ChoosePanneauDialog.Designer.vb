@@ -25,7 +25,7 @@ Partial NotInheritable Class ChoosePanneauDialog
     Btn_Annuler = New Krypton.Toolkit.KryptonButton()
     PictureBox1 = New PictureBox()
     PictureBox2 = New PictureBox()
-    grpExtract = New Krypton.Toolkit.KryptonGroup()
+    grpModele = New Krypton.Toolkit.KryptonGroup()
     LabeledTextBox3 = New GallaTor.Winforms.KryptonToolkit.Controls.LabeledTextBox()
     dBindModeles = New BindingSource(components)
     LabeledTextBox2 = New GallaTor.Winforms.KryptonToolkit.Controls.LabeledTextBox()
@@ -33,7 +33,7 @@ Partial NotInheritable Class ChoosePanneauDialog
     PictureBox3 = New PictureBox()
     KryptonLabel3 = New Krypton.Toolkit.KryptonLabel()
     LabeledTextBox1 = New GallaTor.Winforms.KryptonToolkit.Controls.LabeledTextBox()
-    txtCodeAlerte = New GallaTor.Winforms.KryptonToolkit.Controls.LabeledTextBox()
+    txtFormatPapier = New GallaTor.Winforms.KryptonToolkit.Controls.LabeledTextBox()
     cmbPancarte = New GallaTor.Winforms.KryptonToolkit.Controls.LabeledComboBox()
     KryptonLabel2 = New Krypton.Toolkit.KryptonLabel()
     KryptonGroup1 = New Krypton.Toolkit.KryptonGroup()
@@ -43,16 +43,16 @@ Partial NotInheritable Class ChoosePanneauDialog
     LblTitre1 = New Krypton.Toolkit.KryptonLabel()
     CType(PictureBox1, ComponentModel.ISupportInitialize).BeginInit()
     CType(PictureBox2, ComponentModel.ISupportInitialize).BeginInit()
-    CType(grpExtract, ComponentModel.ISupportInitialize).BeginInit()
-    CType(grpExtract.Panel, ComponentModel.ISupportInitialize).BeginInit()
-    grpExtract.Panel.SuspendLayout()
+    CType(grpModele, ComponentModel.ISupportInitialize).BeginInit()
+    CType(grpModele.Panel, ComponentModel.ISupportInitialize).BeginInit()
+    grpModele.Panel.SuspendLayout()
     CType(LabeledTextBox3, ComponentModel.ISupportInitialize).BeginInit()
     CType(dBindModeles, ComponentModel.ISupportInitialize).BeginInit()
     CType(LabeledTextBox2, ComponentModel.ISupportInitialize).BeginInit()
     Panel1.SuspendLayout()
     CType(PictureBox3, ComponentModel.ISupportInitialize).BeginInit()
     CType(LabeledTextBox1, ComponentModel.ISupportInitialize).BeginInit()
-    CType(txtCodeAlerte, ComponentModel.ISupportInitialize).BeginInit()
+    CType(txtFormatPapier, ComponentModel.ISupportInitialize).BeginInit()
     CType(cmbPancarte, ComponentModel.ISupportInitialize).BeginInit()
     CType(KryptonGroup1, ComponentModel.ISupportInitialize).BeginInit()
     CType(KryptonGroup1.Panel, ComponentModel.ISupportInitialize).BeginInit()
@@ -110,27 +110,27 @@ Partial NotInheritable Class ChoosePanneauDialog
     PictureBox2.TabIndex = 6
     PictureBox2.TabStop = False
     ' 
-    ' grpExtract
+    ' grpModele
     ' 
-    grpExtract.Anchor = AnchorStyles.Bottom Or AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
-    grpExtract.Location = New Point(3, 178)
-    grpExtract.Name = "grpExtract"
+    grpModele.Anchor = AnchorStyles.Bottom Or AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
+    grpModele.Location = New Point(3, 178)
+    grpModele.Name = "grpModele"
     ' 
-    ' grpExtract.Panel
+    ' grpModele.Panel
     ' 
-    grpExtract.Panel.Controls.Add(LabeledTextBox3)
-    grpExtract.Panel.Controls.Add(LabeledTextBox2)
-    grpExtract.Panel.Controls.Add(Panel1)
-    grpExtract.Panel.Controls.Add(KryptonLabel3)
-    grpExtract.Panel.Controls.Add(LabeledTextBox1)
-    grpExtract.Panel.Controls.Add(txtCodeAlerte)
-    grpExtract.Panel.Controls.Add(cmbPancarte)
-    grpExtract.Panel.Controls.Add(PictureBox2)
-    grpExtract.Panel.Controls.Add(KryptonLabel2)
-    grpExtract.Size = New Size(616, 362)
-    grpExtract.StateCommon.Border.DrawBorders = CType((((Krypton.Toolkit.PaletteDrawBorders.Top Or Krypton.Toolkit.PaletteDrawBorders.Bottom) Or Krypton.Toolkit.PaletteDrawBorders.Left) Or Krypton.Toolkit.PaletteDrawBorders.Right), Krypton.Toolkit.PaletteDrawBorders)
-    grpExtract.StateCommon.Border.Rounding = 7F
-    grpExtract.TabIndex = 4
+    grpModele.Panel.Controls.Add(LabeledTextBox3)
+    grpModele.Panel.Controls.Add(LabeledTextBox2)
+    grpModele.Panel.Controls.Add(Panel1)
+    grpModele.Panel.Controls.Add(KryptonLabel3)
+    grpModele.Panel.Controls.Add(LabeledTextBox1)
+    grpModele.Panel.Controls.Add(txtFormatPapier)
+    grpModele.Panel.Controls.Add(cmbPancarte)
+    grpModele.Panel.Controls.Add(PictureBox2)
+    grpModele.Panel.Controls.Add(KryptonLabel2)
+    grpModele.Size = New Size(616, 362)
+    grpModele.StateCommon.Border.DrawBorders = CType((((Krypton.Toolkit.PaletteDrawBorders.Top Or Krypton.Toolkit.PaletteDrawBorders.Bottom) Or Krypton.Toolkit.PaletteDrawBorders.Left) Or Krypton.Toolkit.PaletteDrawBorders.Right), Krypton.Toolkit.PaletteDrawBorders)
+    grpModele.StateCommon.Border.Rounding = 7F
+    grpModele.TabIndex = 4
     ' 
     ' LabeledTextBox3
     ' 
@@ -216,21 +216,21 @@ Partial NotInheritable Class ChoosePanneauDialog
     LabeledTextBox1.TextAlign = HorizontalAlignment.Center
     LabeledTextBox1.TextBackColor = Color.Empty
     ' 
-    ' txtCodeAlerte
+    ' txtFormatPapier
     ' 
-    txtCodeAlerte.Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
-    txtCodeAlerte.BackStyleType = GallaTor.Winforms.KryptonToolkit.Controls.BackStyleType.Input
-    txtCodeAlerte.DataBindings.Add(New Binding("Text", dBindModeles, "FormatPapier", True))
-    txtCodeAlerte.Font = New Font("Arial", 8.25F, FontStyle.Regular, GraphicsUnit.Point, CByte(0))
-    txtCodeAlerte.LabelText = "Format papier"
-    txtCodeAlerte.Location = New Point(141, 62)
-    txtCodeAlerte.MaxLength = 3
-    txtCodeAlerte.Name = "txtCodeAlerte"
-    txtCodeAlerte.ReadOnly = True
-    txtCodeAlerte.Size = New Size(227, 19)
-    txtCodeAlerte.TabIndex = 2
-    txtCodeAlerte.TextAlign = HorizontalAlignment.Center
-    txtCodeAlerte.TextBackColor = Color.Empty
+    txtFormatPapier.Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
+    txtFormatPapier.BackStyleType = GallaTor.Winforms.KryptonToolkit.Controls.BackStyleType.Input
+    txtFormatPapier.DataBindings.Add(New Binding("Text", dBindModeles, "FormatPapier", True))
+    txtFormatPapier.Font = New Font("Arial", 8.25F, FontStyle.Regular, GraphicsUnit.Point, CByte(0))
+    txtFormatPapier.LabelText = "Format papier"
+    txtFormatPapier.Location = New Point(141, 62)
+    txtFormatPapier.MaxLength = 3
+    txtFormatPapier.Name = "txtFormatPapier"
+    txtFormatPapier.ReadOnly = True
+    txtFormatPapier.Size = New Size(227, 19)
+    txtFormatPapier.TabIndex = 2
+    txtFormatPapier.TextAlign = HorizontalAlignment.Center
+    txtFormatPapier.TextBackColor = Color.Empty
     ' 
     ' cmbPancarte
     ' 
@@ -324,7 +324,7 @@ Partial NotInheritable Class ChoosePanneauDialog
     ClientSize = New Size(619, 601)
     ControlBox = False
     Controls.Add(KryptonGroup1)
-    Controls.Add(grpExtract)
+    Controls.Add(grpModele)
     Controls.Add(Btn_Annuler)
     Controls.Add(Btn_OK)
     Icon = CType(resources.GetObject("$this.Icon"), Icon)
@@ -339,21 +339,21 @@ Partial NotInheritable Class ChoosePanneauDialog
     TopMost = True
     Controls.SetChildIndex(Btn_OK, 0)
     Controls.SetChildIndex(Btn_Annuler, 0)
-    Controls.SetChildIndex(grpExtract, 0)
+    Controls.SetChildIndex(grpModele, 0)
     Controls.SetChildIndex(KryptonGroup1, 0)
     CType(PictureBox1, ComponentModel.ISupportInitialize).EndInit()
     CType(PictureBox2, ComponentModel.ISupportInitialize).EndInit()
-    CType(grpExtract.Panel, ComponentModel.ISupportInitialize).EndInit()
-    grpExtract.Panel.ResumeLayout(False)
-    grpExtract.Panel.PerformLayout()
-    CType(grpExtract, ComponentModel.ISupportInitialize).EndInit()
+    CType(grpModele.Panel, ComponentModel.ISupportInitialize).EndInit()
+    grpModele.Panel.ResumeLayout(False)
+    grpModele.Panel.PerformLayout()
+    CType(grpModele, ComponentModel.ISupportInitialize).EndInit()
     CType(LabeledTextBox3, ComponentModel.ISupportInitialize).EndInit()
     CType(dBindModeles, ComponentModel.ISupportInitialize).EndInit()
     CType(LabeledTextBox2, ComponentModel.ISupportInitialize).EndInit()
     Panel1.ResumeLayout(False)
     CType(PictureBox3, ComponentModel.ISupportInitialize).EndInit()
     CType(LabeledTextBox1, ComponentModel.ISupportInitialize).EndInit()
-    CType(txtCodeAlerte, ComponentModel.ISupportInitialize).EndInit()
+    CType(txtFormatPapier, ComponentModel.ISupportInitialize).EndInit()
     CType(cmbPancarte, ComponentModel.ISupportInitialize).EndInit()
     CType(KryptonGroup1.Panel, ComponentModel.ISupportInitialize).EndInit()
     KryptonGroup1.Panel.ResumeLayout(False)
@@ -368,11 +368,11 @@ Partial NotInheritable Class ChoosePanneauDialog
   Friend WithEvents Btn_Annuler As Krypton.Toolkit.KryptonButton
   Friend WithEvents PictureBox1 As PictureBox
   Friend WithEvents PictureBox2 As PictureBox
-  Friend WithEvents grpExtract As Krypton.Toolkit.KryptonGroup
+  Friend WithEvents grpModele As Krypton.Toolkit.KryptonGroup
   Friend WithEvents KryptonLabel2 As Krypton.Toolkit.KryptonLabel
   Friend WithEvents KryptonGroup1 As Krypton.Toolkit.KryptonGroup
   Friend WithEvents cmbPancarte As GallaTor.Winforms.KryptonToolkit.Controls.LabeledComboBox
-  Friend WithEvents txtCodeAlerte As GallaTor.Winforms.KryptonToolkit.Controls.LabeledTextBox
+  Friend WithEvents txtFormatPapier As GallaTor.Winforms.KryptonToolkit.Controls.LabeledTextBox
   Friend WithEvents LabeledTextBox1 As GallaTor.Winforms.KryptonToolkit.Controls.LabeledTextBox
   Friend WithEvents KryptonLabel3 As Krypton.Toolkit.KryptonLabel
   Friend WithEvents PictureBox3 As PictureBox

@@ -15,7 +15,6 @@ Namespace Krypton.Toolkit
 
     Public Class GroupStateCommon
         Public ReadOnly Property Border As New PaletteBorder
-        Public Property BackStyle As PaletteBackStyle
     End Class
 
     Public Class KryptonGroup
@@ -63,7 +62,6 @@ Namespace Krypton.Toolkit
         ''' <summary>Heading, description and image shown in the header.</summary>
         Public ReadOnly Property ValuesPrimary As HeaderValues
         Public Property HeaderVisibleSecondary As Boolean = True
-        Public ReadOnly Property StateCommon As New GroupStateCommon
 
         Private Sub ShowValues()
             _heading.Text = ValuesPrimary.Heading
